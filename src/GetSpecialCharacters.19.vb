@@ -1,0 +1,246 @@
+Partial Public Class GetSpecialCharacters
+
+    ''' <summary>
+    ''' Returns the smooth-breathing form of a single Greek letter, keeping its accent and iota
+    ''' subscript where the table has one. Input with no Case opens the shortcuts box and comes back
+    ''' unchanged.
+    ''' </summary>
+    Public Function changeGreekVowelToSmooth(ByVal selectedLetterBehindCursor As String) As String
+        ' Starting from the input lets the Case Else path return the letter as it was passed in,
+        ' with no second assignment.
+        Dim smoothLetter As String = selectedLetterBehindCursor
+        ' Select Case uses the first Case whose string matches and skips any later Case with the
+        ' same string. Moving an entry higher can change what a letter returns.
+        Select Case selectedLetterBehindCursor
+            Case "α" : smoothLetter = "ἀ"
+            ' Letters that already carry smooth breathing map to themselves. They return as they
+            ' are instead of falling to Case Else and opening the help box.
+            Case "ἀ" : smoothLetter = "ἀ"
+            Case "ὰ" : smoothLetter = "ἂ"
+            Case "ά" : smoothLetter = "ἄ"
+            ' Rough breathing is swapped for smooth and any accent is kept, so rough plus acute
+            ' becomes smooth plus acute.
+            Case "ἁ" : smoothLetter = "ἀ"
+            Case "ἃ" : smoothLetter = "ἂ"
+            Case "ἅ" : smoothLetter = "ἄ"
+            Case "ἄ" : smoothLetter = "ἄ"
+            Case "ἇ" : smoothLetter = "ἆ"
+            Case "ᾁ" : smoothLetter = "ᾀ"
+            Case "ᾃ" : smoothLetter = "ᾂ"
+            Case "ᾅ" : smoothLetter = "ᾄ"
+            Case "ᾇ" : smoothLetter = "ᾆ"
+            Case "ᾁ" : smoothLetter = "ᾀ"
+
+            Case "ᾱ" : smoothLetter = "ἀ"
+            Case "ᾰ" : smoothLetter = "ἀ"
+            Case "ᾶ" : smoothLetter = "ἆ"
+            Case "ᾳ" : smoothLetter = "ᾁ"
+            Case "ᾲ" : smoothLetter = "ᾂ"
+            Case "ᾴ" : smoothLetter = "ᾄ"
+            Case "ᾇ" : smoothLetter = "ᾆ"
+
+            Case "Α" : smoothLetter = "Ἀ"
+            Case "A" : smoothLetter = "Ἀ"
+            Case "Ὰ" : smoothLetter = "Ἂ"
+            Case "Ά" : smoothLetter = "Ἄ"
+            Case "Ἁ" : smoothLetter = "Ἀ"
+            Case "Ἃ" : smoothLetter = "Ἂ"
+            Case "Ἅ" : smoothLetter = "Ἄ"
+            Case "Ἇ" : smoothLetter = "Ἆ"
+
+            ' Iota subscripts
+            Case "ᾼ" : smoothLetter = "ᾈ"
+            Case "ᾉ" : smoothLetter = "ᾈ"
+            Case "ᾋ" : smoothLetter = "ᾊ"
+            Case "ᾍ" : smoothLetter = "ᾌ"
+            Case "ᾏ" : smoothLetter = "ᾎ"
+
+            Case "ε" : smoothLetter = "ἐ"
+            Case "έ" : smoothLetter = "ἔ"
+            Case "ὲ" : smoothLetter = "ἒ"
+            Case "ἑ" : smoothLetter = "ἐ"
+            Case "ἓ" : smoothLetter = "ἒ"
+            Case "ἕ" : smoothLetter = "ἔ"
+
+            ' Consonants have no precomposed breathing form, so a mark is appended and the result
+            ' is two characters: "β" in gives "βʼ" out. Callers that replace exactly one character
+            ' must allow for the longer string.
+            Case "Β" : smoothLetter = "Βʼ"
+            Case "β" : smoothLetter = "βʼ"
+            Case "Γ" : smoothLetter = "Γʼ"
+            Case "γ" : smoothLetter = "γʼ"
+            Case "Δ" : smoothLetter = "Δʼ"
+            Case "δ" : smoothLetter = "δʼ"
+            Case "Ζ" : smoothLetter = "Ζʼ"
+            Case "ζ" : smoothLetter = "ζʼ"
+            Case "Θ" : smoothLetter = "Θʼ"
+            Case "θ" : smoothLetter = "θʼ"
+            Case "Κ" : smoothLetter = "Κʼ"
+            Case "κ" : smoothLetter = "κʼ"
+            Case "Λ" : smoothLetter = "Λʼ"
+            Case "λ" : smoothLetter = "λʼ"
+            Case "Μ" : smoothLetter = "Μʼ"
+            Case "μ" : smoothLetter = "μʼ"
+            Case "Ν" : smoothLetter = "Νʼ"
+            Case "ν" : smoothLetter = "νʼ"
+            Case "Π" : smoothLetter = "Πʼ"
+            Case "π" : smoothLetter = "πʼ"
+            Case "Ρ" : smoothLetter = "Ρʼ"
+            Case "ρ" : smoothLetter = "ρʼ"
+            Case "Σ" : smoothLetter = "Σʼ"
+            Case "σ" : smoothLetter = "σʼ"
+            Case "Τ" : smoothLetter = "Τʼ"
+            Case "τ" : smoothLetter = "τʼ"
+            Case "Φ" : smoothLetter = "Φʼ"
+            Case "φ" : smoothLetter = "φʼ"
+            Case "Χ" : smoothLetter = "Χʼ"
+            Case "χ" : smoothLetter = "χʼ"
+            Case "Ψ" : smoothLetter = "Ψʼ"
+            Case "ψ" : smoothLetter = "ψʼ"
+
+            Case "Ε" : smoothLetter = "Ἐ"
+            Case "Ὲ" : smoothLetter = "Ἒ"
+            Case "Έ" : smoothLetter = "Ἔ"
+            Case "Ἑ" : smoothLetter = "Ἐ"
+            Case "Ἓ" : smoothLetter = "Ἒ"
+            Case "Ἕ" : smoothLetter = "Ἔ"
+
+            Case "η" : smoothLetter = "ἠ"
+            Case "ἠ" : smoothLetter = "ἠ"
+            Case "ὴ" : smoothLetter = "ἢ"
+            Case "ή" : smoothLetter = "ἤ"
+            Case "ἡ" : smoothLetter = "ἠ"
+            Case "ἣ" : smoothLetter = "ἢ"
+            Case "ἥ" : smoothLetter = "ἤ"
+            Case "ῆ" : smoothLetter = "ἦ"
+            Case "ἧ" : smoothLetter = "ἦ"
+            Case "ῃ" : smoothLetter = "ᾐ"
+            Case "ῂ" : smoothLetter = "ᾒ"
+            Case "ῄ" : smoothLetter = "ᾔ"
+
+            Case "ᾑ" : smoothLetter = "ᾐ"
+            Case "ᾓ" : smoothLetter = "ᾒ"
+            Case "ᾕ" : smoothLetter = "ᾔ"
+
+            Case "ᾗ" : smoothLetter = "ᾖ"
+
+            Case "Η" : smoothLetter = "Ἠ"
+            Case "Ὴ" : smoothLetter = "Ἢ"
+            Case "Ή" : smoothLetter = "Ἤ"
+            Case "Ἡ" : smoothLetter = "Ἠ"
+            Case "Ἣ" : smoothLetter = "Ἢ"
+            Case "Ἥ" : smoothLetter = "Ἤ"
+            Case "Ἧ" : smoothLetter = "Ἦ"
+
+            ' Iota subscripts
+            Case "ᾙ" : smoothLetter = "ᾘ"
+            Case "ᾛ" : smoothLetter = "ᾚ"
+            Case "ᾝ" : smoothLetter = "ᾜ"
+            Case "ᾟ" : smoothLetter = "ᾞ"
+
+            Case "ι" : smoothLetter = "ἰ"
+            Case "ἰ" : smoothLetter = "ἰ"
+            Case "ὶ" : smoothLetter = "ἲ"
+            Case "ί" : smoothLetter = "ἴ"
+            Case "ἵ" : smoothLetter = "ἴ"
+            Case "ῖ" : smoothLetter = "ἶ"
+            Case "ἱ" : smoothLetter = "ἰ"
+            Case "ἳ" : smoothLetter = "ἲ"
+            Case "ἵ" : smoothLetter = "ἴ"
+            Case "ἷ" : smoothLetter = "ἶ"
+            Case "ῐ" : smoothLetter = "ἰ"
+            Case "ῑ" : smoothLetter = "ἰ"
+            Case "ῖ" : smoothLetter = "ἰ"
+            Case "ἲ" : smoothLetter = "ἴ"
+            Case "ἲ" : smoothLetter = "ἲ"
+
+            Case "Ι" : smoothLetter = "Ἰ"
+            Case "Ἰ" : smoothLetter = "Ἰ"
+            Case "Ὶ" : smoothLetter = "Ἲ"
+            Case "Ί" : smoothLetter = "Ἴ"
+            Case "Ἱ" : smoothLetter = "Ἰ"
+            Case "Ἳ" : smoothLetter = "Ἲ"
+            Case "Ἵ" : smoothLetter = "Ἴ"
+            Case "Ἷ" : smoothLetter = "Ἶ"
+            Case "Ῐ" : smoothLetter = "Ἰ"
+            Case "Ῑ" : smoothLetter = "Ἰ"
+            Case "Ἲ" : smoothLetter = "Ἴ"
+            Case "Ἲ" : smoothLetter = "Ἲ"
+            Case "Ἵ" : smoothLetter = "Ἴ"
+
+            Case "ο" : smoothLetter = "ὀ"
+            Case "ὸ" : smoothLetter = "ὂ"
+            Case "ό" : smoothLetter = "ὄ"
+            Case "ὁ" : smoothLetter = "ὀ"
+            Case "ὃ" : smoothLetter = "ὂ"
+            Case "ὅ" : smoothLetter = "ὄ"
+
+            Case "Ο" : smoothLetter = "Ὀ"
+            Case "Ὸ" : smoothLetter = "Ὂ"
+            Case "Ό" : smoothLetter = "Ὄ"
+            Case "Ὁ" : smoothLetter = "Ὀ"
+            Case "Ὃ" : smoothLetter = "Ὂ"
+            Case "Ὅ" : smoothLetter = "Ὄ"
+
+            Case "υ" : smoothLetter = "ὐ"
+            Case "ὺ" : smoothLetter = "ὒ"
+            Case "ύ" : smoothLetter = "ὔ"
+            Case "ῦ" : smoothLetter = "ὖ"
+
+            Case "ὑ" : smoothLetter = "ὐ"
+            Case "ὓ" : smoothLetter = "ὒ"
+            Case "ὕ" : smoothLetter = "ὔ"
+            Case "ὗ" : smoothLetter = "ὖ"
+
+            Case "ω" : smoothLetter = "ὠ"
+            Case "ὠ" : smoothLetter = "ὠ"
+            Case "ὼ" : smoothLetter = "ὤ"
+            Case "ώ" : smoothLetter = "ὤ"
+            Case "ῶ" : smoothLetter = "ὦ"
+            Case "ῳ" : smoothLetter = "ᾠ"
+            Case "ὼ" : smoothLetter = "ὢ"
+            Case "ώ" : smoothLetter = "ὤ"
+            Case "ὡ" : smoothLetter = "ὠ"
+            Case "ὣ" : smoothLetter = "ὢ"
+            Case "ὥ" : smoothLetter = "ὤ"
+            Case "ὧ" : smoothLetter = "ὦ"
+            Case "ῳ" : smoothLetter = "ᾠ"
+            Case "ᾡ" : smoothLetter = "ᾠ"
+            Case "ᾣ" : smoothLetter = "ᾢ"
+            Case "ᾥ" : smoothLetter = "ᾤ"
+            Case "ῲ" : smoothLetter = "ᾢ"
+            Case "ῴ" : smoothLetter = "ᾤ"
+            Case "ᾧ" : smoothLetter = "ᾦ"
+            Case "ῶ" : smoothLetter = "ὦ"
+
+            Case "Ω" : smoothLetter = "Ὠ"
+            Case "Ὼ" : smoothLetter = "Ὢ"
+            Case "Ω" : smoothLetter = "Ὠ"
+            Case "Ὼ" : smoothLetter = "Ὢ"
+            Case "Ώ" : smoothLetter = "Ὤ"
+            Case "ῼ" : smoothLetter = "ᾨ"
+            Case "Ὼ" : smoothLetter = "ᾪ"
+            Case "Ὡ" : smoothLetter = "Ὠ"
+            Case "Ὣ" : smoothLetter = "Ὢ"
+            Case "Ὥ" : smoothLetter = "Ὤ"
+            Case "Ὧ" : smoothLetter = "Ὦ"
+            Case "ᾩ" : smoothLetter = "ᾨ"
+            Case "ᾫ" : smoothLetter = "ᾪ"
+            Case "ᾭ" : smoothLetter = "ᾬ"
+            Case "ᾯ" : smoothLetter = "ᾮ"
+            Case "ῼ" : smoothLetter = "ᾨ"
+
+            Case "ρ" : smoothLetter = "ῤ"
+            Case "ῥ" : smoothLetter = "ῤ"
+
+            Case Else
+                ' Also reached for non-Greek text and for strings longer than one character. The
+                ' box opens on every such call.
+                showGreekSpecialCharactersShortcutsBox()
+        End Select
+        ' Returns one character for a matched vowel, two for a matched consonant, or the input
+        ' unchanged.
+        Return smoothLetter
+    End Function
+
+End Class

@@ -1,0 +1,198 @@
+Partial Public Class GetSpecialCharacters
+
+    ''' <summary>
+    ''' Maps a single vowel to the same vowel with an umlaut, keeping its case, and returns the
+    ''' result. Only a, e, i, o and u are handled, whether plain or carrying another accent. Any
+    ''' other input, including an empty string or more than one character, comes back unchanged.
+    ''' </summary>
+    Public Function changeItalianVowelToUmlaut(ByVal selectedLetterBehindCursor As String) As String
+        ' Starts as the input so that the Case Else branch returns the caller's text as it was.
+        Dim selectedLetterBehindCursorToUserReturn As String = selectedLetterBehindCursor
+        ' Select Case runs only the first Case that matches. A repeated label further down is
+        ' never reached, so a new mapping must not reuse a label that is already listed.
+        Select Case selectedLetterBehindCursor
+            Case "a"
+                selectedLetterBehindCursorToUserReturn = "ä"
+            ' An input that already has an umlaut maps to itself. Pressing the shortcut again
+            ' leaves the letter as it is and does not open the help box.
+            Case "ä"
+                selectedLetterBehindCursorToUserReturn = "ä"
+            Case "à"
+                selectedLetterBehindCursorToUserReturn = "ä"
+            Case "ä"
+                selectedLetterBehindCursorToUserReturn = "ä"
+            Case "ă"
+                selectedLetterBehindCursorToUserReturn = "ä"
+            Case "á"
+                selectedLetterBehindCursorToUserReturn = "ä"
+            Case "â"
+                selectedLetterBehindCursorToUserReturn = "ä"
+            Case "ā"
+                selectedLetterBehindCursorToUserReturn = "ä"
+
+            ' Upper-case forms have their own Case entries so the result keeps the input's case:
+            ' "A" gives "Ä", never "ä".
+            Case "A"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+            Case "Ä"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+            Case "À"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+            Case "Ä"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+            Case "Ă"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+            Case "Á"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+            Case "Â"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+            Case "Ā"
+                selectedLetterBehindCursorToUserReturn = "Ä"
+
+            Case "e"
+                selectedLetterBehindCursorToUserReturn = "ë"
+            Case "ë"
+                selectedLetterBehindCursorToUserReturn = "ë"
+            Case "è"
+                selectedLetterBehindCursorToUserReturn = "ë"
+            Case "ë"
+                selectedLetterBehindCursorToUserReturn = "ë"
+            Case "ĕ"
+                selectedLetterBehindCursorToUserReturn = "ë"
+            Case "é"
+                selectedLetterBehindCursorToUserReturn = "ë"
+            Case "ê"
+                selectedLetterBehindCursorToUserReturn = "ë"
+            Case "ē"
+                selectedLetterBehindCursorToUserReturn = "ë"
+
+            Case "E"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+            Case "Ë"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+            Case "È"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+            Case "Ë"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+            Case "Ĕ"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+            Case "É"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+            Case "Ê"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+            Case "Ē"
+                selectedLetterBehindCursorToUserReturn = "Ë"
+
+            Case "i"
+                selectedLetterBehindCursorToUserReturn = "ï"
+            Case "ï"
+                selectedLetterBehindCursorToUserReturn = "ï"
+            Case "ì"
+                selectedLetterBehindCursorToUserReturn = "ï"
+            Case "ï"
+                selectedLetterBehindCursorToUserReturn = "ï"
+            Case "ĭ"
+                selectedLetterBehindCursorToUserReturn = "ï"
+            Case "í"
+                selectedLetterBehindCursorToUserReturn = "ï"
+            Case "î"
+                selectedLetterBehindCursorToUserReturn = "ï"
+            Case "ī"
+                selectedLetterBehindCursorToUserReturn = "ï"
+
+            Case "I"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+            Case "Ï"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+            Case "Ì"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+            Case "Ï"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+            Case "Ĭ"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+            Case "Í"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+            Case "Î"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+            Case "Ī"
+                selectedLetterBehindCursorToUserReturn = "Ï"
+
+            Case "o"
+                selectedLetterBehindCursorToUserReturn = "ö"
+            Case "ö"
+                selectedLetterBehindCursorToUserReturn = "ö"
+            Case "ò"
+                selectedLetterBehindCursorToUserReturn = "ö"
+            Case "ö"
+                selectedLetterBehindCursorToUserReturn = "ö"
+            Case "ŏ"
+                selectedLetterBehindCursorToUserReturn = "ö"
+            Case "ó"
+                selectedLetterBehindCursorToUserReturn = "ö"
+            Case "ô"
+                selectedLetterBehindCursorToUserReturn = "ö"
+            Case "ō"
+                selectedLetterBehindCursorToUserReturn = "ö"
+
+            Case "O"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+            Case "Ö"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+            Case "Ò"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+            Case "Ö"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+            Case "Ŏ"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+            Case "Ó"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+            Case "Ô"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+            Case "Ō"
+                selectedLetterBehindCursorToUserReturn = "Ö"
+
+            Case "u"
+                selectedLetterBehindCursorToUserReturn = "ü"
+            Case "ü"
+                selectedLetterBehindCursorToUserReturn = "ü"
+            Case "ù"
+                selectedLetterBehindCursorToUserReturn = "ü"
+            Case "ü"
+                selectedLetterBehindCursorToUserReturn = "ü"
+            Case "ŭ"
+                selectedLetterBehindCursorToUserReturn = "ü"
+            Case "ú"
+                selectedLetterBehindCursorToUserReturn = "ü"
+            Case "û"
+                selectedLetterBehindCursorToUserReturn = "ü"
+            Case "ū"
+                selectedLetterBehindCursorToUserReturn = "ü"
+
+            Case "U"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            Case "Ü"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            Case "Ù"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            Case "Ü"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            Case "Ŭ"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            Case "Ú"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            Case "Û"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            Case "Ū"
+                selectedLetterBehindCursorToUserReturn = "Ü"
+            ' Anything that is not a listed vowel opens the shortcuts help as a side effect. The
+            ' caller still gets the input back, so it can write the value back without checking
+            ' which branch ran.
+            Case Else
+                showItalianSpecialCharactersShortcutsBox()
+        End Select
+        ' The result is always exactly one of the listed umlaut letters or the original input,
+        ' never Nothing unless Nothing was passed in.
+        Return selectedLetterBehindCursorToUserReturn
+    End Function
+
+End Class
