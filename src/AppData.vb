@@ -32,12 +32,12 @@ Public Class AppData
             pStrBuildDateTime = buildDateTimeString
 
             ' Math.Abs of a Boolean writes 1 or 0, because True converts to -1 and False to 0.
-            DFK.keyStr_FrmOptionsOpenFromLastLocation = "FrmOptionsOpenFromLastLocation=" & (Math.Abs(pBoolFrmOptionsOpenFromLastLocation)) & vbCrLf
-            DFK.keyStr_AlwaysUseWhiteBackgroundColorForPrinting = "AlwaysUseWhiteBackgroundColorForPrinting=" & (Math.Abs(pBoolAlwaysUseWhiteBackgroundColorForPrinting)) & vbCrLf
-            DFK.keyStr_FrmOptionsMouseOver = "FrmOptionsMouseOver=" & (Math.Abs(pBoolSetfocusOnTextboxOnMouseover)) & vbCrLf
-            DFK.keyStr_FrmOptionsOptOutOfFutureChangeFontWarnings = "FrmOptionsOptOutOfFutureChangeFontWarnings=" & (Math.Abs(pBoolFrmOptionsOptOutOfFutureChangeFontWarnings)) & vbCrLf
+            DFK.keyStr_FrmOptionsOpenFromLastLocation = "FrmOptionsOpenFromLastLocation=" & (Math.Abs(CInt(pBoolFrmOptionsOpenFromLastLocation))) & vbCrLf
+            DFK.keyStr_AlwaysUseWhiteBackgroundColorForPrinting = "AlwaysUseWhiteBackgroundColorForPrinting=" & (Math.Abs(CInt(pBoolAlwaysUseWhiteBackgroundColorForPrinting))) & vbCrLf
+            DFK.keyStr_FrmOptionsMouseOver = "FrmOptionsMouseOver=" & (Math.Abs(CInt(pBoolSetfocusOnTextboxOnMouseover))) & vbCrLf
+            DFK.keyStr_FrmOptionsOptOutOfFutureChangeFontWarnings = "FrmOptionsOptOutOfFutureChangeFontWarnings=" & (Math.Abs(CInt(pBoolFrmOptionsOptOutOfFutureChangeFontWarnings))) & vbCrLf
             DFK.keyStr_LastBackUpCount = "LastBackUpCount=" & pIntLastBackUpCount & vbCrLf
-            DFK.keyStr_SupressLanguageCheck = "SupressLanguageCheck=" & (Math.Abs(pBoolSupressWarningWhenLanguageNotInstalled)) & vbCrLf
+            DFK.keyStr_SupressLanguageCheck = "SupressLanguageCheck=" & (Math.Abs(CInt(pBoolSupressWarningWhenLanguageNotInstalled))) & vbCrLf
             DFK.keyStr_SetUserAgreed = "SetUserAgreed=" & pStrSetUserAgreed & vbCrLf
             showOrHide = DFK.keyStr_FrmOptionsOpenFromLastLocation & DFK.keyStr_AlwaysUseWhiteBackgroundColorForPrinting & DFK.keyStr_FrmOptionsMouseOver & DFK.keyStr_FrmOptionsOptOutOfFutureChangeFontWarnings & DFK.keyStr_LastBackUpCount & DFK.keyStr_SupressLanguageCheck & DFK.keyStr_SetUserAgreed
 

@@ -461,7 +461,7 @@ Partial Public Class FrmMain
             Case Keys.F1
                 ' AddOwnedForm keeps the help and colour forms above this one and minimises them
                 ' along with it.
-                Help.ShowHelp(FrmHelp, path)
+                System.Windows.Forms.Help.ShowHelp(FrmHelp, path)
                 AddOwnedForm(FrmHelp)
             Case Keys.F2
                 btnSave.PerformClick()

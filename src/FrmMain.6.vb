@@ -111,7 +111,7 @@ Partial Public Class FrmMain
 
     Private Sub ToolStripMenuItemViewHelp_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemViewHelp.Click
         Try
-            Help.ShowHelp(FrmHelp, path)
+            System.Windows.Forms.Help.ShowHelp(FrmHelp, path)
         Catch ex As Exception
             FIO.reportError("Error:" & ex.StackTrace & ". . . ." & vbNewLine & Err.Description & vbNewLine _
             & " Exception:  " & ex.ToString())

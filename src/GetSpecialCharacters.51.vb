@@ -195,4 +195,19 @@ Partial Public Class GetSpecialCharacters
 
     End Function
 
+    Sub showSpanishSpecialCharactersShortcutsBox()
+
+        MsgBox("Language must be set to Spanish (Spain, International Sort) to make this change.  Place the cursor immediately after the vowel you want to change. If the vowel form does not exist in Spanish, no change can be made." & vbCrLf &
+"Type the vowel, then Ctrl \  ---»   ÀÈÌÒÙàèìòù" & vbCrLf &
+"Type the vowel, then Ctrl /  ---»  ÁÉÍÓÚáéíóú" & vbCrLf &
+"Type the vowel, then Ctrl ;  ---»  ÄËÏÖÜäëïöü" & vbCrLf &
+"Type the vowel, then Ctrl '  ---»  ÂÊÎÔÛâêîôû" & vbCrLf &
+"Type the vowel, then Ctrl -  ---»  ĀĒĪŌŪāēīōū" & vbCrLf &
+"Type the vowel, then Ctrl =  ---»  ĂĔĬŎŬăĕĭŏŭ" & vbCrLf &
+"Type (N or n) then click the ñ button for ---»  Ñ or ñ" & vbCrLf &
+"Click the ¿ and ¡ buttons for ¿ and ¡  |||  ALSO: See Spanish keyboard map" & vbCrLf &
+"Hold down CTRL ( for  «,   or  CTRL ) for »" & vbCrLf)
+
+    End Sub
+
 End Class

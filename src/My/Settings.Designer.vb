@@ -54,6 +54,210 @@ Namespace My
                 Me("UserAccepts") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("English (United States)")> _
+        Public Property pStrLanguage0() As String
+            Get
+                Return CType(Me("pStrLanguage0"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("pStrLanguage0") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Greek (Greece)")> _
+        Public Property pStrLanguage1() As String
+            Get
+                Return CType(Me("pStrLanguage1"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("pStrLanguage1") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Russian (Russia)")> _
+        Public Property pStrLanguage2() As String
+            Get
+                Return CType(Me("pStrLanguage2"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("pStrLanguage2") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("90")> _
+        Public Property pIntFrmMainXLocation() As Integer
+            Get
+                Return CType(Me("pIntFrmMainXLocation"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("pIntFrmMainXLocation") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("100")> _
+        Public Property pIntFrmMainYLocation() As Integer
+            Get
+                Return CType(Me("pIntFrmMainYLocation"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("pIntFrmMainYLocation") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("1080")> _
+        Public Property pIntFrmMainWidth() As Integer
+            Get
+                Return CType(Me("pIntFrmMainWidth"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("pIntFrmMainWidth") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("900")> _
+        Public Property pIntFrmMainHeight() As Integer
+            Get
+                Return CType(Me("pIntFrmMainHeight"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("pIntFrmMainHeight") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("0")> _
+        Public Property pIntFrmMainRTBSelectionStart() As Integer
+            Get
+                Return CType(Me("pIntFrmMainRTBSelectionStart"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("pIntFrmMainRTBSelectionStart") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Silver")> _
+        Public Property pColor_BackColor() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_BackColor"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_BackColor") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Red")> _
+        Public Property pColor_ColorPanel0() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel0"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel0") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("DarkGreen")> _
+        Public Property pColor_ColorPanel1() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel1"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel1") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("DarkBlue")> _
+        Public Property pColor_ColorPanel2() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel2"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel2") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Chocolate")> _
+        Public Property pColor_ColorPanel3() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel3"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel3") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("DarkMagenta")> _
+        Public Property pColor_ColorPanel4() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel4"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel4") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("LightSeaGreen")> _
+        Public Property pColor_ColorPanel5() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel5"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel5") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("SlateBlue")> _
+        Public Property pColor_ColorPanel6() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel6"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel6") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("SaddleBrown")> _
+        Public Property pColor_ColorPanel7() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("pColor_ColorPanel7"), Global.System.Drawing.Color)
+            End Get
+            Set(ByVal value As Global.System.Drawing.Color)
+                Me("pColor_ColorPanel7") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
