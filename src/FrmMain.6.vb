@@ -201,13 +201,13 @@ Partial Public Class FrmMain
     End Sub
 #End Region
 
-    Private Sub RichTextBoxPrintCtrl0_DoubleClick(sender As System.Object, e As System.EventArgs)
+    Private Sub RichTextBoxPrintCtrl0_DoubleClick(sender As System.Object, e As System.EventArgs) Handles RTBMain.DoubleClick
         Dim lngMaxLen As Long = RTBMain.TextLength
         Dim tchar As String = ""
         Dim lngI As Int32 = RTBMain.SelectionStart
         Dim buffer As String = ""
         Try
-            Do While Not Char.IsWhiteSpace(tchar) And Not Char.IsPunctuation(tchar) And lngI < lngMaxLen
+            Do While Not Char.IsWhiteSpace(tchar) And Not Char.IsPunctuation(tchar) And lngI <= lngMaxLen
                 lngI = lngI + 1
                 buffer &= tchar
                 tchar = Mid(RTBMain.Text, lngI, 1)

@@ -21,4 +21,12 @@ Public Class RichTextBoxPrintCtrl
         e.Graphics.DrawString(pageText.Substring(0, charsFitted), Font, Brushes.Black, e.MarginBounds, format)
         Return charFrom + charsFitted
     End Function
+
+    ''' <summary>
+    ''' Mono's form takes Alt+Up and Alt+Down as moves between controls; as input keys they reach
+    ''' the form's KeyDown, which changes the language.
+    ''' </summary>
+    Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
+        Return keyData = (Keys.Alt Or Keys.Up) OrElse keyData = (Keys.Alt Or Keys.Down) OrElse MyBase.IsInputKey(keyData)
+    End Function
 End Class

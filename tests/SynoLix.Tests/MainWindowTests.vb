@@ -1,0 +1,90 @@
+Imports System.Reflection
+Imports SynoLix.My
+
+''' <summary>
+''' Focus, caret and mouse events of the main window, raised the way Windows Forms raises them.
+''' </summary>
+Public Class MainWindowTests
+
+    Private Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
+    End Sub
+
+    Private Shared Function ShownMain() As FrmMain
+        Dim main As FrmMain = MyProject.Forms.FrmMain
+        main.Show()
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub ReturnPutsCaretBackAtThePlaceBeforeTheLastClick()
+        Dim main As FrmMain = ShownMain()
+        main.RTBMain.Text = "alpha beta gamma"
+        main.RTBMain.SelectionStart = 3
+        Raise(main.RTBMain, "OnClick", EventArgs.Empty)
+        main.RTBMain.SelectionStart = 12
+        Raise(main.RTBMain, "OnClick", EventArgs.Empty)
+        main.BtnReturn.PerformClick()
+        Assert.Equal(3, main.RTBMain.SelectionStart)
+        Assert.Equal(0, Properties.pIntTxtBoxLastFocusedOn)
+    End Sub
+
+    <Fact>
+    Public Sub ReturnWithNothingRecordedLeavesTheCaret()
+        Dim main As FrmMain = ShownMain()
+        CType(GetType(FrmMain).GetField("returnStack", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(main), Stack(Of Integer)).Clear()
+        main.RTBMain.Text = "alpha beta"
+        main.RTBMain.SelectionStart = 5
+        main.BtnReturn.PerformClick()
+        Assert.Equal(5, main.RTBMain.SelectionStart)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickedWordGoesToTheSearchBox()
+        Dim main As FrmMain = ShownMain()
+        main.RTBMain.Text = "alpha beta, delta"
+        main.RTBMain.SelectionStart = 6
+        Raise(main.RTBMain, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("beta", main.RichTextBox1.Text)
+        main.RTBMain.SelectionStart = 12
+        Raise(main.RTBMain, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal("delta", main.RichTextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MouseOverFocusesTheBoxOnlyWithTheOption()
+        Dim main As FrmMain = ShownMain()
+        Properties.pIntTxtBoxLastFocusedOn = 0
+        Properties.pBoolSetfocusOnTextboxOnMouseover = False
+        Raise(main.RichTextBox1, "OnMouseEnter", EventArgs.Empty)
+        Assert.Equal(0, Properties.pIntTxtBoxLastFocusedOn)
+        Properties.pBoolSetfocusOnTextboxOnMouseover = True
+        Raise(main.RichTextBox1, "OnMouseEnter", EventArgs.Empty)
+        Assert.Equal(1, Properties.pIntTxtBoxLastFocusedOn)
+        Raise(main.RTBMain, "OnMouseEnter", EventArgs.Empty)
+        Assert.Equal(0, Properties.pIntTxtBoxLastFocusedOn)
+        Properties.pBoolSetfocusOnTextboxOnMouseover = False
+    End Sub
+
+    <Fact>
+    Public Sub EditingMarksTheTextModified()
+        Dim main As FrmMain = ShownMain()
+        Properties.pBoolRTBModified = False
+        Raise(main.RTBMain, "OnKeyUp", New KeyEventArgs(Keys.Right))
+        Assert.False(Properties.pBoolRTBModified)
+        main.RTBMain.Modified = True
+        Raise(main.RTBMain, "OnKeyUp", New KeyEventArgs(Keys.A))
+        Assert.True(Properties.pBoolRTBModified)
+    End Sub
+
+    <Fact>
+    Public Sub FocusGoesBackToTheTextAfterALanguageChange()
+        Dim main As FrmMain = ShownMain()
+        Properties.pIntTxtBoxLastFocusedOn = 0
+        main.handleLanguageChangeOnDownArrow()
+        Assert.True(Properties.pBoolLanguageJustChanged)
+        Raise(main, "OnLostFocus", EventArgs.Empty)
+        Assert.False(Properties.pBoolLanguageJustChanged)
+        main.handleLanguageChangeOnUpArrow()
+    End Sub
+End Class
