@@ -21,6 +21,32 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub OnlyInstalledLanguagesAndLatinPassTheOptionsCheck()
+        Properties.pBoolSupressWarningWhenLanguageNotInstalled = True
+        Dim installed As String = InputLanguage.InstalledInputLanguages(0).Culture.EnglishName
+        Assert.False(MyProject.Forms.FrmMain.GetInstalledLanguages(installed))
+        Assert.False(MyProject.Forms.FrmMain.GetInstalledLanguages("Latin (Ancient)"))
+        Assert.True(MyProject.Forms.FrmMain.GetInstalledLanguages("Klingon (Qo'noS)"))
+        Properties.pBoolSupressWarningWhenLanguageNotInstalled = False
+    End Sub
+
+    <Fact>
+    Public Sub SettingsFileKeepsOptionsForTheNextStart()
+        Dim settingsData As New AppData
+        Properties.pBoolSetfocusOnTextboxOnMouseover = True
+        Properties.pColor_BackColor = Color.FromArgb(255, 10, 20, 30)
+        settingsData.saveApplicationSettingsToINIFile()
+        Properties.pBoolSetfocusOnTextboxOnMouseover = False
+        Properties.pColor_BackColor = Color.Silver
+        settingsData.getApplicationSettingsFromINIFile()
+        Assert.True(Properties.pBoolSetfocusOnTextboxOnMouseover)
+        Assert.Equal(Color.FromArgb(255, 10, 20, 30).ToArgb(), Properties.pColor_BackColor.ToArgb())
+        Properties.pBoolSetfocusOnTextboxOnMouseover = False
+        Properties.pColor_BackColor = Color.Silver
+        settingsData.saveApplicationSettingsToINIFile()
+    End Sub
+
+    <Fact>
     Public Sub ColorStringsReadBackBothForms()
         Dim clrFns As New ColorFns
         Assert.Equal(Color.Red, clrFns.interpretColorString(Color.Red.ToString(), -1))
