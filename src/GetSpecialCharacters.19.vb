@@ -34,7 +34,7 @@ Partial Public Class GetSpecialCharacters
             Case "ᾱ" : smoothLetter = "ἀ"
             Case "ᾰ" : smoothLetter = "ἀ"
             Case "ᾶ" : smoothLetter = "ἆ"
-            Case "ᾳ" : smoothLetter = "ᾁ"
+            Case "ᾳ" : smoothLetter = "ᾀ"
             Case "ᾲ" : smoothLetter = "ᾂ"
             Case "ᾴ" : smoothLetter = "ᾄ"
             Case "ᾇ" : smoothLetter = "ᾆ"
@@ -86,7 +86,6 @@ Partial Public Class GetSpecialCharacters
             Case "Π" : smoothLetter = "Πʼ"
             Case "π" : smoothLetter = "πʼ"
             Case "Ρ" : smoothLetter = "Ρʼ"
-            Case "ρ" : smoothLetter = "ρʼ"
             Case "Σ" : smoothLetter = "Σʼ"
             Case "σ" : smoothLetter = "σʼ"
             Case "Τ" : smoothLetter = "Τʼ"
@@ -151,7 +150,6 @@ Partial Public Class GetSpecialCharacters
             Case "ῐ" : smoothLetter = "ἰ"
             Case "ῑ" : smoothLetter = "ἰ"
             Case "ῖ" : smoothLetter = "ἰ"
-            Case "ἲ" : smoothLetter = "ἴ"
             Case "ἲ" : smoothLetter = "ἲ"
 
             Case "Ι" : smoothLetter = "Ἰ"
@@ -164,7 +162,6 @@ Partial Public Class GetSpecialCharacters
             Case "Ἷ" : smoothLetter = "Ἶ"
             Case "Ῐ" : smoothLetter = "Ἰ"
             Case "Ῑ" : smoothLetter = "Ἰ"
-            Case "Ἲ" : smoothLetter = "Ἴ"
             Case "Ἲ" : smoothLetter = "Ἲ"
             Case "Ἵ" : smoothLetter = "Ἴ"
 
@@ -194,7 +191,6 @@ Partial Public Class GetSpecialCharacters
 
             Case "ω" : smoothLetter = "ὠ"
             Case "ὠ" : smoothLetter = "ὠ"
-            Case "ὼ" : smoothLetter = "ὤ"
             Case "ώ" : smoothLetter = "ὤ"
             Case "ῶ" : smoothLetter = "ὦ"
             Case "ῳ" : smoothLetter = "ᾠ"
@@ -241,6 +237,226 @@ Partial Public Class GetSpecialCharacters
         ' Returns one character for a matched vowel, two for a matched consonant, or the input
         ' unchanged.
         Return smoothLetter
+    End Function
+
+    ''' <summary>
+    ''' Returns the rough-breathing form of a single Greek letter, keeping its accent and iota
+    ''' subscript where the table has one; ρ and Ρ give ῥ and Ῥ. Input with no Case opens the
+    ''' shortcuts box and comes back unchanged.
+    ''' </summary>
+    Public Function changeGreekVowelToRough(ByVal selectedLetterBehindCursor As String) As String
+        Dim roughLetter As String = selectedLetterBehindCursor
+        Select Case selectedLetterBehindCursor
+            Case "α" : roughLetter = "ἁ"
+            ' Letters that already carry rough breathing map to themselves.
+            Case "ἁ" : roughLetter = "ἁ"
+            Case "ὰ" : roughLetter = "ἃ"
+            Case "ά" : roughLetter = "ἅ"
+            ' Smooth breathing is swapped for rough and any accent is kept.
+            Case "ἀ" : roughLetter = "ἁ"
+            Case "ἂ" : roughLetter = "ἃ"
+            Case "ἄ" : roughLetter = "ἅ"
+            Case "ἅ" : roughLetter = "ἅ"
+            Case "ἆ" : roughLetter = "ἇ"
+            Case "ᾀ" : roughLetter = "ᾁ"
+            Case "ᾂ" : roughLetter = "ᾃ"
+            Case "ᾄ" : roughLetter = "ᾅ"
+            Case "ᾆ" : roughLetter = "ᾇ"
+
+            Case "ᾱ" : roughLetter = "ἁ"
+            Case "ᾰ" : roughLetter = "ἁ"
+            Case "ᾶ" : roughLetter = "ἇ"
+            Case "ᾳ" : roughLetter = "ᾁ"
+            Case "ᾲ" : roughLetter = "ᾃ"
+            Case "ᾴ" : roughLetter = "ᾅ"
+
+            Case "Α" : roughLetter = "Ἁ"
+            Case "A" : roughLetter = "Ἁ"
+            Case "Ὰ" : roughLetter = "Ἃ"
+            Case "Ά" : roughLetter = "Ἅ"
+            Case "Ἀ" : roughLetter = "Ἁ"
+            Case "Ἂ" : roughLetter = "Ἃ"
+            Case "Ἄ" : roughLetter = "Ἅ"
+            Case "Ἆ" : roughLetter = "Ἇ"
+
+            ' Iota subscripts
+            Case "ᾼ" : roughLetter = "ᾉ"
+            Case "ᾈ" : roughLetter = "ᾉ"
+            Case "ᾊ" : roughLetter = "ᾋ"
+            Case "ᾌ" : roughLetter = "ᾍ"
+            Case "ᾎ" : roughLetter = "ᾏ"
+
+            Case "ε" : roughLetter = "ἑ"
+            Case "έ" : roughLetter = "ἕ"
+            Case "ὲ" : roughLetter = "ἓ"
+            Case "ἐ" : roughLetter = "ἑ"
+            Case "ἒ" : roughLetter = "ἓ"
+            Case "ἔ" : roughLetter = "ἕ"
+
+            ' Consonants other than rho have no precomposed breathing form, so a mark is appended
+            ' and the result is two characters: "β" in gives "βʽ" out.
+            Case "Β" : roughLetter = "Βʽ"
+            Case "β" : roughLetter = "βʽ"
+            Case "Γ" : roughLetter = "Γʽ"
+            Case "γ" : roughLetter = "γʽ"
+            Case "Δ" : roughLetter = "Δʽ"
+            Case "δ" : roughLetter = "δʽ"
+            Case "Ζ" : roughLetter = "Ζʽ"
+            Case "ζ" : roughLetter = "ζʽ"
+            Case "Θ" : roughLetter = "Θʽ"
+            Case "θ" : roughLetter = "θʽ"
+            Case "Κ" : roughLetter = "Κʽ"
+            Case "κ" : roughLetter = "κʽ"
+            Case "Λ" : roughLetter = "Λʽ"
+            Case "λ" : roughLetter = "λʽ"
+            Case "Μ" : roughLetter = "Μʽ"
+            Case "μ" : roughLetter = "μʽ"
+            Case "Ν" : roughLetter = "Νʽ"
+            Case "ν" : roughLetter = "νʽ"
+            Case "Π" : roughLetter = "Πʽ"
+            Case "π" : roughLetter = "πʽ"
+            Case "Ρ" : roughLetter = "Ῥ"
+            Case "ρ" : roughLetter = "ῥ"
+            Case "Σ" : roughLetter = "Σʽ"
+            Case "σ" : roughLetter = "σʽ"
+            Case "Τ" : roughLetter = "Τʽ"
+            Case "τ" : roughLetter = "τʽ"
+            Case "Φ" : roughLetter = "Φʽ"
+            Case "φ" : roughLetter = "φʽ"
+            Case "Χ" : roughLetter = "Χʽ"
+            Case "χ" : roughLetter = "χʽ"
+            Case "Ψ" : roughLetter = "Ψʽ"
+            Case "ψ" : roughLetter = "ψʽ"
+
+            Case "Ε" : roughLetter = "Ἑ"
+            Case "Ὲ" : roughLetter = "Ἓ"
+            Case "Έ" : roughLetter = "Ἕ"
+            Case "Ἐ" : roughLetter = "Ἑ"
+            Case "Ἒ" : roughLetter = "Ἓ"
+            Case "Ἔ" : roughLetter = "Ἕ"
+
+            Case "η" : roughLetter = "ἡ"
+            Case "ἡ" : roughLetter = "ἡ"
+            Case "ὴ" : roughLetter = "ἣ"
+            Case "ή" : roughLetter = "ἥ"
+            Case "ἠ" : roughLetter = "ἡ"
+            Case "ἢ" : roughLetter = "ἣ"
+            Case "ἤ" : roughLetter = "ἥ"
+            Case "ῆ" : roughLetter = "ἧ"
+            Case "ἦ" : roughLetter = "ἧ"
+            Case "ῃ" : roughLetter = "ᾑ"
+            Case "ῂ" : roughLetter = "ᾓ"
+            Case "ῄ" : roughLetter = "ᾕ"
+
+            Case "ᾐ" : roughLetter = "ᾑ"
+            Case "ᾒ" : roughLetter = "ᾓ"
+            Case "ᾔ" : roughLetter = "ᾕ"
+
+            Case "ᾖ" : roughLetter = "ᾗ"
+
+            Case "Η" : roughLetter = "Ἡ"
+            Case "Ὴ" : roughLetter = "Ἣ"
+            Case "Ή" : roughLetter = "Ἥ"
+            Case "Ἠ" : roughLetter = "Ἡ"
+            Case "Ἢ" : roughLetter = "Ἣ"
+            Case "Ἤ" : roughLetter = "Ἥ"
+            Case "Ἦ" : roughLetter = "Ἧ"
+
+            ' Iota subscripts
+            Case "ᾘ" : roughLetter = "ᾙ"
+            Case "ᾚ" : roughLetter = "ᾛ"
+            Case "ᾜ" : roughLetter = "ᾝ"
+            Case "ᾞ" : roughLetter = "ᾟ"
+
+            Case "ι" : roughLetter = "ἱ"
+            Case "ἱ" : roughLetter = "ἱ"
+            Case "ὶ" : roughLetter = "ἳ"
+            Case "ί" : roughLetter = "ἵ"
+            Case "ἴ" : roughLetter = "ἵ"
+            Case "ῖ" : roughLetter = "ἷ"
+            Case "ἰ" : roughLetter = "ἱ"
+            Case "ἲ" : roughLetter = "ἳ"
+            Case "ἶ" : roughLetter = "ἷ"
+            Case "ῐ" : roughLetter = "ἱ"
+            Case "ῑ" : roughLetter = "ἱ"
+            Case "ἳ" : roughLetter = "ἳ"
+
+            Case "Ι" : roughLetter = "Ἱ"
+            Case "Ἱ" : roughLetter = "Ἱ"
+            Case "Ὶ" : roughLetter = "Ἳ"
+            Case "Ί" : roughLetter = "Ἵ"
+            Case "Ἰ" : roughLetter = "Ἱ"
+            Case "Ἲ" : roughLetter = "Ἳ"
+            Case "Ἴ" : roughLetter = "Ἵ"
+            Case "Ἶ" : roughLetter = "Ἷ"
+            Case "Ῐ" : roughLetter = "Ἱ"
+            Case "Ῑ" : roughLetter = "Ἱ"
+            Case "Ἳ" : roughLetter = "Ἳ"
+
+            Case "ο" : roughLetter = "ὁ"
+            Case "ὸ" : roughLetter = "ὃ"
+            Case "ό" : roughLetter = "ὅ"
+            Case "ὀ" : roughLetter = "ὁ"
+            Case "ὂ" : roughLetter = "ὃ"
+            Case "ὄ" : roughLetter = "ὅ"
+
+            Case "Ο" : roughLetter = "Ὁ"
+            Case "Ὸ" : roughLetter = "Ὃ"
+            Case "Ό" : roughLetter = "Ὅ"
+            Case "Ὀ" : roughLetter = "Ὁ"
+            Case "Ὂ" : roughLetter = "Ὃ"
+            Case "Ὄ" : roughLetter = "Ὅ"
+
+            Case "υ" : roughLetter = "ὑ"
+            Case "ὺ" : roughLetter = "ὓ"
+            Case "ύ" : roughLetter = "ὕ"
+            Case "ῦ" : roughLetter = "ὗ"
+
+            Case "ὐ" : roughLetter = "ὑ"
+            Case "ὒ" : roughLetter = "ὓ"
+            Case "ὔ" : roughLetter = "ὕ"
+            Case "ὖ" : roughLetter = "ὗ"
+
+            Case "Υ" : roughLetter = "Ὑ"
+            Case "Ὺ" : roughLetter = "Ὓ"
+            Case "Ύ" : roughLetter = "Ὕ"
+
+            Case "ω" : roughLetter = "ὡ"
+            Case "ὡ" : roughLetter = "ὡ"
+            Case "ὼ" : roughLetter = "ὣ"
+            Case "ώ" : roughLetter = "ὥ"
+            Case "ῶ" : roughLetter = "ὧ"
+            Case "ῳ" : roughLetter = "ᾡ"
+            Case "ὠ" : roughLetter = "ὡ"
+            Case "ὢ" : roughLetter = "ὣ"
+            Case "ὤ" : roughLetter = "ὥ"
+            Case "ὦ" : roughLetter = "ὧ"
+            Case "ᾠ" : roughLetter = "ᾡ"
+            Case "ᾢ" : roughLetter = "ᾣ"
+            Case "ᾤ" : roughLetter = "ᾥ"
+            Case "ῲ" : roughLetter = "ᾣ"
+            Case "ῴ" : roughLetter = "ᾥ"
+            Case "ᾦ" : roughLetter = "ᾧ"
+
+            Case "Ω" : roughLetter = "Ὡ"
+            Case "Ὼ" : roughLetter = "Ὣ"
+            Case "Ώ" : roughLetter = "Ὥ"
+            Case "ῼ" : roughLetter = "ᾩ"
+            Case "Ὠ" : roughLetter = "Ὡ"
+            Case "Ὢ" : roughLetter = "Ὣ"
+            Case "Ὤ" : roughLetter = "Ὥ"
+            Case "Ὦ" : roughLetter = "Ὧ"
+            Case "ᾨ" : roughLetter = "ᾩ"
+            Case "ᾪ" : roughLetter = "ᾫ"
+            Case "ᾬ" : roughLetter = "ᾭ"
+            Case "ᾮ" : roughLetter = "ᾯ"
+
+            Case "ῤ" : roughLetter = "ῥ"
+
+            Case Else
+                showGreekSpecialCharactersShortcutsBox()
+        End Select
+        Return roughLetter
     End Function
 
 End Class
