@@ -70,6 +70,7 @@ Public Class MainWindowTests
     Public Sub EditingMarksTheTextModified()
         Dim main As FrmMain = ShownMain()
         Properties.pBoolRTBModified = False
+        main.RTBMain.Modified = False
         Raise(main.RTBMain, "OnKeyUp", New KeyEventArgs(Keys.Right))
         Assert.False(Properties.pBoolRTBModified)
         main.RTBMain.Modified = True
