@@ -169,8 +169,9 @@ Public Class Search
             entryNumber = 0
             searchesTitlesFromFile = GetSearchTitlesFromFile(SearchesDataPath) ' Searches.dat file titles
             ' With no argument this opens the file dialog. If the user cancels, the list is empty
-            ' and the searches file is still rewritten from its own titles only.
+            ' and nothing is imported.
             overWriteTitleList = GetSearchTitlesFromFile()   ' from the file chosen in the dialog
+            If overWriteTitleList.Count = 0 Then Return overWriteTitleList
 
             overwriteNumber = 0
             For Each itemTitle In overWriteTitleList 'Searches to be overwritten
@@ -181,25 +182,16 @@ Public Class Search
                     If resultQuestion = DialogResult.Yes Then
                         overwriteNumber = searchesTitlesFromFile.IndexOf(itemTitle)
 
-                        ' On Yes the title leaves the existing list, so the imported copy takes
-                        ' its place when the lists are merged.
-                        searchesTitlesFromFile.Remove(itemTitle)
                         overWriteListNumbers.Add("item" + CStr(overwriteNumber))
 
                     Else 'we are not overwriting
-                        overwriteNumber = actualTitlesList.IndexOf(itemTitle)
+                        overwriteNumber = overWriteTitleList.IndexOf(itemTitle)
 
                         actualTitlesList.Add(itemTitle)
                         actuallMatchisList.Add("item" + CStr(overwriteNumber))
                     End If 'for file overwrite
                 End If 'if searchesTitlesFromFile.Contains(itemTitle) Then
                 entryNumber += 1
-            Next
-
-            ' Titles the user chose not to overwrite are dropped from the import list, so the
-            ' existing entry stays. The returned list then holds only the titles taken in.
-            For Each itemTitle In actualTitlesList
-                overWriteTitleList.Remove(itemTitle)
             Next
 
             'none overwriting titles 
@@ -220,7 +212,16 @@ Public Class Search
                 End If
                 entryNumber += 1
             Next
-            matchListByNumber = getTitlesByNumber(titleListByNumber, dataFolderName, SearchesDatFileName)
+            matchListByNumber = getTitlesByNumber(titleListByNumber, Path.GetDirectoryName(importFilePath), Path.GetFileName(importFilePath))
+
+            ' Both lists keep their numbering until the entries are read. Now titles the user chose
+            ' not to overwrite are dropped from the import list, so the existing entry stays, and
+            ' on Yes the title leaves the existing list, so the imported copy takes its place when
+            ' the lists are merged. The returned list then holds only the titles taken in.
+            For Each itemTitle In actualTitlesList
+                overWriteTitleList.Remove(itemTitle)
+            Next
+            searchesTitlesFromFile.RemoveAll(Function(t) overWriteTitleList.Contains(t))
 
             ' This refers to the same list as searchesTitlesFromFile, not a copy, so imported
             ' titles are appended to the existing titles list itself. Matchislist and titlesList

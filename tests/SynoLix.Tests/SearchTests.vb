@@ -1,0 +1,171 @@
+Imports SynoLix.My
+
+''' <summary>
+''' Quick search, the colour search window, saved searches, language markers and sections, through
+''' the default form instances as the program joins them.
+''' </summary>
+Public Class SearchTests
+
+    Private Function shownMain(ByVal text As String) As FrmMain
+        Dim main As FrmMain = MyProject.Forms.FrmMain
+        main.Show()
+        main.RTBMain.Text = text
+        main.RTBMain.Select(0, 0)
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' The colour window, opened as btnColor opens it, with its rows empty, no options and
+    ''' Replace all.
+    ''' </summary>
+    Private Function clearedColorWindow() As FrmColor
+        MyProject.Forms.FrmMain.btnColor.PerformClick()
+        Dim frm As FrmColor = MyProject.Forms.FrmColor
+        For k As Integer = 2 To 17
+            FrmMain.ActiveTxtBoxList(k).Text = ""
+        Next
+        frm.chkMatchCase.Checked = False
+        frm.chkWordOnly.Checked = False
+        frm.chIgnoreLanguageMarkers.Checked = True
+        frm.rbReplaceAll.Checked = True
+        Return frm
+    End Function
+
+    Private Function colorAt(ByVal box As RichTextBox, ByVal position As Integer) As Integer
+        box.Select(position, 1)
+        Return box.SelectionColor.ToArgb()
+    End Function
+
+    <Fact>
+    Public Sub QuickSearchFindsFirstNextPreviousAndLast()
+        Dim main As FrmMain = shownMain("one two three one two three")
+        clearedColorWindow()
+        main.RichTextBox1.Text = "two"
+        main.BtnBOFSearch.PerformClick()
+        Assert.Equal({4, 3}, {main.RTBMain.SelectionStart, main.RTBMain.SelectionLength})
+        main.btnFindFwdFrmCursor.PerformClick()
+        Assert.Equal(18, main.RTBMain.SelectionStart)
+        main.btnFindRevFrmCursor.PerformClick()
+        Assert.Equal(4, main.RTBMain.SelectionStart)
+        main.btnEofSearch.PerformClick()
+        Assert.Equal(18, main.RTBMain.SelectionStart)
+    End Sub
+
+    <Fact>
+    Public Sub ColorWindowColoursEachRowsWordsInTheRowsColour()
+        Dim main As FrmMain = shownMain("red and green")
+        Dim frm As FrmColor = clearedColorWindow()
+        Assert.True(frm.Visible)
+        frm.rtfFind0.Text = "red"
+        frm.rtfFind1.Text = "green"
+        frm.setFrmColor_ColorArray(0, Color.Red)
+        frm.setFrmColor_ColorArray(1, Color.Green)
+        frm.btnColorText.PerformClick()
+        Assert.Equal(Color.Red.ToArgb(), colorAt(main.RTBMain, 2))
+        Assert.Equal(Color.Green.ToArgb(), colorAt(main.RTBMain, 8))
+        Assert.Equal(main.RTBMain.ForeColor.ToArgb(), colorAt(main.RTBMain, 4))
+        Assert.Equal(Color.Green, main.colorPanel1.BackColor)
+    End Sub
+
+    <Theory>
+    <InlineData(0, "s dog s")>
+    <InlineData(1, "cats dog cats")>
+    <InlineData(2, "scat dog scat")>
+    <InlineData(3, "cat dog cat")>
+    Public Sub ReplaceFollowsTheModeButtons(ByVal mode As Integer, ByVal expected As String)
+        Dim main As FrmMain = shownMain("cat dog cat")
+        main.RTBMain.SelectAll()
+        main.RTBMain.SelectionColor = Color.Red
+        Dim frm As FrmColor = clearedColorWindow()
+        Dim modes() As RadioButton = {frm.rbReplaceAll, frm.rbSuffix, frm.rbPrefix, frm.rbBlackoutList}
+        modes(mode).Checked = True
+        frm.rtfFind0.Text = "cat"
+        frm.rtfReplace0.Text = "s"
+        frm.btnReplace.PerformClick()
+        Assert.Equal(expected, main.RTBMain.Text)
+        Assert.Equal(mode = 3, colorAt(main.RTBMain, main.RTBMain.TextLength - 1) = Color.Black.ToArgb())
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceKeepsToMatchCaseAndWholeWord()
+        Dim main As FrmMain = shownMain("cat Cat category")
+        Dim frm As FrmColor = clearedColorWindow()
+        frm.chkMatchCase.Checked = True
+        frm.chkWordOnly.Checked = True
+        frm.rtfFind0.Text = "cat"
+        frm.rtfReplace0.Text = "dog"
+        frm.btnReplace.PerformClick()
+        Assert.Equal("dog Cat category", main.RTBMain.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceActsOnlyOnTheSectionAtTheCaret()
+        Dim main As FrmMain = shownMain("cat¦¦¦cat cat¦¦¦cat")
+        Dim frm As FrmColor = clearedColorWindow()
+        frm.chIgnoreLanguageMarkers.Checked = False
+        frm.rtfFind0.Text = "cat"
+        frm.rtfReplace0.Text = "s"
+        main.RTBMain.Select(7, 0)
+        frm.btnReplace.PerformClick()
+        Assert.Equal("cat¦¦¦s s¦¦¦cat", main.RTBMain.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SectionAtCaretRunsBetweenTheMarkersAroundIt()
+        Dim main As FrmMain = shownMain("ab¦¦¦cd¦¦¦ef")
+        For Each caretAndSection As Integer() In {({0, 0, 2}), ({2, 0, 2}), ({5, 5, 7}), ({7, 5, 7}), ({12, 10, 12})}
+            main.RTBMain.Select(caretAndSection(0), 0)
+            Assert.Equal({caretAndSection(1), caretAndSection(2)}, main.sectionAtCaret())
+        Next
+        main.RTBMain.Text = "abc"
+        main.RTBMain.Select(1, 0)
+        Assert.Equal({0, 3}, main.sectionAtCaret())
+    End Sub
+
+    <Fact>
+    Public Sub MarkerSwitchesLanguageAndSectionShowsTheTextBetweenMarkers()
+        Dim main As FrmMain = shownMain("alpha ")
+        main.RTBMain.Select(6, 0)
+        main.insertLanguageMarker(1)
+        Assert.True(main.rbLanguage1.Checked)
+        Assert.Equal(Properties.pStrLanguage1, Properties.pStrCurrentLanguage)
+        main.RTBMain.SelectedText = "beta "
+        main.insertLanguageMarker(0)
+        main.RTBMain.SelectedText = "gamma"
+        Assert.Equal("alpha ¦¦¦beta ¦¦¦gamma", main.RTBMain.Text)
+        main.RTBMain.Select(11, 0)
+        main.btnSection.PerformClick()
+        Assert.True(MyProject.Forms.FrmSection.Visible)
+        Assert.Equal("beta ", MyProject.Forms.FrmSection.RTBSection.Text)
+        Assert.True(main.rbLanguage0.Checked)
+        MyProject.Forms.FrmSection.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' A second save after Get Searches was shown must still be listed there, and kept when it
+    ''' closes and rewrites the file. Searches.dat is put back as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub SavedSearchesAreListedAndKeptByGetSearches()
+        shownMain("")
+        Dim frm As FrmColor = clearedColorWindow()
+        Dim dataPath As String = FrmMain.SearchesDatPath
+        Dim saved() As Byte = If(File.Exists(dataPath), File.ReadAllBytes(dataPath), Nothing)
+        Try
+            For Each title As String In {"SearchTests A", "SearchTests B"}
+                frm.rtfFind0.Text = title
+                frm.btnSaveSearch.PerformClick()
+                MyProject.Forms.FrmSaveSearch.txtSearchName.Text = title
+                MyProject.Forms.FrmSaveSearch.btnSave.PerformClick()
+                frm.btnGetSearches.PerformClick()
+                Assert.Equal(title, MyProject.Forms.FrmGetSearches.ListBox1.Items(0))
+                MyProject.Forms.FrmGetSearches.btnClose.PerformClick()
+            Next
+            Dim FIO As New FileIO
+            Assert.Equal({"find0=SearchTests A"}, FIO.getAllSettingsForAGivenTitle("SearchTests A", "Synolix", "Searches.dat").Where(Function(s) s.StartsWith("find0")))
+            Assert.Equal({"SearchTests B", "SearchTests A"}, FIO.GetListOfTitleEntries(FIO.readFile(dataPath, True)).Take(2))
+        Finally
+            If saved Is Nothing Then File.Delete(dataPath) Else File.WriteAllBytes(dataPath, saved)
+        End Try
+    End Sub
+End Class
