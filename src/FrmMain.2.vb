@@ -63,7 +63,11 @@ Partial Public Class FrmMain
         Dim box As RichTextBox = ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn)
         If box.SelectionLength < 1 Then Return
         Dim data As New DataObject
-        data.SetData(DataFormats.Rtf, box.SelectedRtf)
+        ' Mono ends the rich text of every selection with \par, which would paste a line end that
+        ' was not copied.
+        Dim strRtf As String = box.SelectedRtf
+        If Not box.SelectedText.EndsWith(vbLf) Then strRtf = System.Text.RegularExpressions.Regex.Replace(strRtf, "\\par\s*}\s*$", "}")
+        data.SetData(DataFormats.Rtf, strRtf)
         data.SetData(DataFormats.UnicodeText, box.SelectedText)
         Clipboard.SetDataObject(data, True)
     End Sub

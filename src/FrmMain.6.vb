@@ -134,7 +134,7 @@ Partial Public Class FrmMain
         FrmColor.ShowDialog()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemAbout.Click
         FrmAbout.Show()
         ' As an owned form, About stays above the main window and closes with it.
         Me.AddOwnedForm(FrmAbout)
@@ -637,7 +637,7 @@ Partial Public Class FrmMain
 
 #End Region
 
-    Private Sub PrintToFile()
+    Private Sub PrintToFile() Handles ToolStripMenuItemSaveAs.Click
         Dim SaveFileDialog1 As New System.Windows.Forms.SaveFileDialog()
         'Config the save file dialog
         Dim ExtentionSplit As String = ""
@@ -668,6 +668,7 @@ Partial Public Class FrmMain
             End Select
             ' The modified flag is cleared only after the write has returned without an exception.
             Properties.pBoolRTBModified = False
+            Properties.pStrCurrentFilePath = SaveFileDialog1.FileName
         Catch ex As Exception
             FIO.reportError("Error:" & ex.StackTrace & ". . . ." & vbNewLine _
                                         & Err.Description & vbNewLine & " Exception:  " & ex.ToString())

@@ -77,6 +77,7 @@ Partial Class FrmMain
         Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
         Me.PageSetupDialog1 = New System.Windows.Forms.PageSetupDialog()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.FontDialog1 = New System.Windows.Forms.FontDialog()
         Me.ColorDialog1 = New System.Windows.Forms.ColorDialog()
@@ -1071,6 +1072,7 @@ Partial Class FrmMain
         'ToolStripMenuItemWordWrap
         '
         Me.ToolStripMenuItemWordWrap.BackColor = System.Drawing.SystemColors.Control
+        Me.ToolStripMenuItemWordWrap.Checked = True
         Me.ToolStripMenuItemWordWrap.Name = "ToolStripMenuItemWordWrap"
         Me.ToolStripMenuItemWordWrap.Size = New System.Drawing.Size(188, 22)
         Me.ToolStripMenuItemWordWrap.Text = "Word Wrap"
