@@ -164,16 +164,17 @@ Public Class FrmOptions
         ' If a display language is not assigned to a object variable, then
         '   the current values will disappear once the form closes. 
         ' Therefore, reassign the current language to all 3 objects variables
+        ' A combo that shows no language (its language is not installed here) keeps the old one.
 
-        Properties.pStrLanguage0 = cmbLanguage0.Text
+        If cmbLanguage0.Text <> "" Then Properties.pStrLanguage0 = cmbLanguage0.Text
         ' The label keeps the name up to and including its first space, as in the combobox
         ' handlers.
         FrmMain.rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " "))
 
-        Properties.pStrLanguage1 = cmbLanguage1.Text
+        If cmbLanguage1.Text <> "" Then Properties.pStrLanguage1 = cmbLanguage1.Text
         FrmMain.rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " "))
 
-        Properties.pStrLanguage2 = cmbLanguage2.Text
+        If cmbLanguage2.Text <> "" Then Properties.pStrLanguage2 = cmbLanguage2.Text
         FrmMain.rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " "))
 
         ' Set the other miscellaneous checkbox immediately
