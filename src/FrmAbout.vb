@@ -9,7 +9,8 @@ Public Class FrmAbout
             Dim strUrl As String = "http://www.synolix.example"
             km.Navigate(strUrl)
             ' Opens the URL in the default browser; a failure falls to the Catch below.
-            System.Diagnostics.Process.Start(strUrl)
+            ' Mono's Process.Start of an address never reaches xdg-open, so on Unix xdg-open is named.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", strUrl) Else System.Diagnostics.Process.Start(strUrl)
         Catch ex As Exception
             MsgBox("Unable to proceed to this web address, you may not have a default web browser designated.")
         End Try

@@ -194,7 +194,8 @@ Partial Public Class FrmMain
             Web.Navigate(strWebAddress)
             ' Process.Start with an address opens it in the default browser. A failure is shown to
             ' the user instead of being reported.
-            Process.Start(strWebAddress)
+            ' Mono's Process.Start of an address never reaches xdg-open, so on Unix xdg-open is named.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", strWebAddress) Else Process.Start(strWebAddress)
         Catch ex As Exception
             MsgBox("Unable to proceed to this web address, you may not have a default web browser designated.")
         End Try
@@ -268,6 +269,8 @@ Partial Public Class FrmMain
             With PrintPreviewDialog1
                 .Icon = My.Application.ApplicationContext.MainForm.Icon
                 .Document = PrintDocument1
+                ' Mono's preview would otherwise go to the printer through the print dialog's controller.
+                PrintDocument1.PrintController = New StandardPrintController
                 .ShowDialog()
             End With
             ' Preview whitens the background, and the original colour is put back once the dialog
@@ -305,6 +308,8 @@ Partial Public Class FrmMain
             PrintDocument1.PrinterSettings.ToPage = PrintDocument1.PrinterSettings.MaximumPage
             FromPage = 1
             printPassOne = True
+            ' Mono's print preview leaves its own controller on the document, which would only preview.
+            PrintDocument1.PrintController = New StandardPrintController
             If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 PrintDocument1.Print()
             End If
@@ -481,11 +486,11 @@ Partial Public Class FrmMain
                     ' The break only needs adjusting when the measured end lies inside the text.
                     If f + d < RTBMain.Text.Length Then
                         ' If the page would end in the middle of a word, d is walked back to the
-                        ' last line feed and then moved one past it, so the line feed stays on
-                        ' this page. With f = 0, d = 1000 and the last line feed at 940, d becomes
+                        ' last space or line feed and then moved one past it, so it stays on
+                        ' this page. With f = 0, d = 1000 and the last of them at 940, d becomes
                         ' 941.
                         If RTBMain.Text.Substring(f + d, 1) <> " " And RTBMain.Text.Substring(f + d, 1) <> vbLf Then
-                            Do Until d <= 0 OrElse RTBMain.Text.Substring(f + d, 1) = "" OrElse RTBMain.Text.Substring(f + d, 1) = vbLf
+                            Do Until d <= 0 OrElse RTBMain.Text.Substring(f + d, 1) = " " OrElse RTBMain.Text.Substring(f + d, 1) = vbLf
                                 d -= 1
                             Loop
                             d += +1
@@ -519,7 +524,7 @@ Partial Public Class FrmMain
                 intEndChar = f + d
                 If f + d < RTBMain.Text.Length Then
                     If RTBMain.Text.Substring(f + d, 1) <> " " And RTBMain.Text.Substring(f + d, 1) <> vbLf Then
-                        Do Until d <= 0 OrElse RTBMain.Text.Substring(f + d, 1) = "" OrElse RTBMain.Text.Substring(f + d, 1) = vbLf
+                        Do Until d <= 0 OrElse RTBMain.Text.Substring(f + d, 1) = " " OrElse RTBMain.Text.Substring(f + d, 1) = vbLf
                             d -= 1
                         Loop
                         d += +1

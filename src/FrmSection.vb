@@ -241,6 +241,8 @@ Public Class FrmSection
         Try
             ' Print preview
             PrintPreviewDialog2.Document = PrintDocument2
+            ' Mono's preview would otherwise go to the printer through the print dialog's controller.
+            PrintDocument2.PrintController = New StandardPrintController
             ' The preview renders PrintDocument2 through the same PrintPage handler used for
             ' printing.
             PrintPreviewDialog2.ShowDialog()
@@ -268,6 +270,8 @@ Public Class FrmSection
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Try
             ' Print
+            ' Mono's print preview leaves its own controller on the document, which would only preview.
+            PrintDocument2.PrintController = New StandardPrintController
             If PrintDialog2.ShowDialog = DialogResult.OK Then PrintDocument2.Print()
         Catch ex As Exception
             Call FIO.reportError("Error:" & ex.StackTrace & ". . . ." & vbCrLf & Err.Description & vbCrLf & " Exception:  " & ex.ToString)

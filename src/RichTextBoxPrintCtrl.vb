@@ -9,16 +9,32 @@ Public Class RichTextBoxPrintCtrl
 
     ''' <summary>
     ''' Draws the characters from charFrom up to charTo inside the page's margins and returns the
-    ''' index of the first character that did not fit (charTo when all did).
+    ''' index of the first character that did not fit (charTo when all did). The lines are broken
+    ''' where MeasureString breaks them and each is drawn at its own place, because Mono's printer
+    ''' graphics wraps a string drawn in a rectangle elsewhere than it measures it.
     ''' </summary>
     Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
         charTo = Math.Min(charTo, TextLength)
         If charTo <= charFrom Then Return charFrom
         Dim pageText As String = Text.Substring(charFrom, charTo - charFrom)
-        Dim charsFitted, linesFilled As Integer
+        Dim charsFitted, linesFilled, lineChars As Integer
         Dim format As New StringFormat(StringFormatFlags.LineLimit)
-        e.Graphics.MeasureString(pageText, Font, e.MarginBounds.Size, format, charsFitted, linesFilled)
-        e.Graphics.DrawString(pageText.Substring(0, charsFitted), Font, Brushes.Black, e.MarginBounds, format)
+        Dim lineHeight As Single = e.Graphics.MeasureString(pageText, Font, e.MarginBounds.Size, format, charsFitted, linesFilled).Height / Math.Max(linesFilled, 1)
+        Dim lines As New List(Of String)
+        Dim rest As String = pageText.Substring(0, charsFitted)
+        Do While rest.Length > 0
+            e.Graphics.MeasureString(rest, Font, New SizeF(e.MarginBounds.Width, lineHeight * 1.5F), format, lineChars, linesFilled)
+            lineChars = Math.Max(lineChars, 1)
+            lines.Add(rest.Substring(0, lineChars).TrimEnd())
+            rest = rest.Substring(lineChars)
+        Loop
+        ' Mono's printer graphics (not its 96 dpi preview) draws text at 100/72 of the place and size
+        ' it measures: a 72/100 scale puts it back.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso e.Graphics.DpiX <> 96 Then e.Graphics.ScaleTransform(0.72F, 0.72F)
+        For i As Integer = 0 To lines.Count - 1
+            e.Graphics.DrawString(lines(i), Font, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top + i * lineHeight)
+        Next
+        e.Graphics.ResetTransform()
         Return charFrom + charsFitted
     End Function
 End Class

@@ -1,0 +1,42 @@
+Imports System.Drawing.Printing
+Imports SynoLix.My
+
+''' <summary>
+''' Printing as Print Preview runs it: the main window's PrintDocument1 and its PrintPage handler,
+''' drawn on bitmap pages so that no printer is needed.
+''' </summary>
+Public Class HostTests
+
+    Private Class BitmapPages
+        Inherits PrintController
+        Public Pages As New List(Of Bitmap)
+
+        Public Overrides Function OnStartPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
+            Pages.Add(New Bitmap(827, 1169))
+            Dim g As Graphics = Graphics.FromImage(Pages.Last)
+            g.PageUnit = GraphicsUnit.Display
+            Return g
+        End Function
+
+        Public Overrides Sub OnEndPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs)
+            ' A page break that makes no headway would otherwise print for ever.
+            If Pages.Count >= 50 Then e.Cancel = True
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ParagraphLongerThanAPageIsBrokenBetweenWords()
+        Dim main As FrmMain = MyProject.Forms.FrmMain
+        main.RTBMain.WordWrap = True
+        main.RTBMain.Text = String.Join(" ", Enumerable.Repeat("word", 3000))
+        Dim controller As New BitmapPages
+        With main.PrintDocument1
+            .DefaultPageSettings.PaperSize = New PaperSize("A4", 827, 1169)
+            .PrinterSettings.FromPage = 1
+            .PrinterSettings.ToPage = .PrinterSettings.MaximumPage
+            .PrintController = controller
+            .Print()
+        End With
+        Assert.InRange(controller.Pages.Count, 2, 20)
+    End Sub
+End Class
