@@ -29,6 +29,7 @@ Partial Class FrmAbout
         Me.lblwwwSynolixcom = New System.Windows.Forms.Label()
         Me.lblSynolix = New System.Windows.Forms.Label()
         Me.lblCopyright = New System.Windows.Forms.Label()
+        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.SuspendLayout()
         '
         'lblCreated
@@ -115,6 +116,14 @@ Partial Class FrmAbout
         Me.lblCopyright.TabIndex = 6
         Me.lblCopyright.Text = "© Copyright 2012, 2013 By Synolix Color Master"
         '
+        'LinkLabel1
+        '
+        Me.LinkLabel1.AutoSize = True
+        Me.LinkLabel1.BackColor = System.Drawing.Color.Transparent
+        Me.LinkLabel1.Location = New System.Drawing.Point(196, 240)
+        Me.LinkLabel1.Name = "LinkLabel1"
+        Me.LinkLabel1.Text = "http://www.synolix.example"
+        '
         'FrmAbout
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(12.0!, 23.0!)
@@ -123,6 +132,7 @@ Partial Class FrmAbout
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.ClientSize = New System.Drawing.Size(640, 316)
         Me.Controls.Add(Me.lblCopyright)
+        Me.Controls.Add(Me.LinkLabel1)
         Me.Controls.Add(Me.lblSynolix)
         Me.Controls.Add(Me.lblwwwSynolixcom)
         Me.Controls.Add(Me.lblMinebex)
