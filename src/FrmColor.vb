@@ -8,6 +8,7 @@ Partial Public Class FrmColor
 
     Public Sub New()
         InitializeComponent()
+        Location = New Point(Properties.pIntFrmColorXLocation, Properties.pIntFrmColorYLocation)
         For k As Integer = 0 To 7
             colorButtons()(k).BackColor = colorArray(k)
             findBoxes()(k).ForeColor = colorArray(k)
