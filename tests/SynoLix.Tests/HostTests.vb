@@ -39,4 +39,23 @@ Public Class HostTests
         End With
         Assert.InRange(controller.Pages.Count, 2, 20)
     End Sub
+    <Fact>
+    Public Sub SpeakReadsTheSelectionAtTheChosenRateAndVolume()
+        Dim main As FrmMain = MyProject.Forms.FrmMain
+        main.Show()
+        main.RTBMain.Text = "the quick brown fox"
+        main.RTBMain.Select(4, 11)
+        main.btnUDRate.Value = 3
+        main.btnUDVolume.Value = 5
+        Dim spoken As New StringWriter
+        Dim stdout As TextWriter = Console.Out
+        Console.SetOut(spoken)
+        Try
+            main.btnSpeak.PerformClick()
+        Finally
+            Console.SetOut(stdout)
+            main.btnStopSpeaking.PerformClick()
+        End Try
+        Assert.Equal("[speech rate=3 volume=5] quick brown", spoken.ToString().Trim())
+    End Sub
 End Class

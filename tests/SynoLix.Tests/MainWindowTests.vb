@@ -83,9 +83,23 @@ Public Class MainWindowTests
         Dim main As FrmMain = ShownMain()
         Properties.pIntTxtBoxLastFocusedOn = 0
         main.handleLanguageChangeOnDownArrow()
+        Assert.True(main.rbLanguage1.Checked)
+        Assert.Equal(Properties.pStrLanguage1, Properties.pStrCurrentLanguage)
         Assert.True(Properties.pBoolLanguageJustChanged)
         Raise(main, "OnLostFocus", EventArgs.Empty)
         Assert.False(Properties.pBoolLanguageJustChanged)
         main.handleLanguageChangeOnUpArrow()
+    End Sub
+    <Fact>
+    Public Sub FunctionKeyOpensTheColourWindowAndEscapeHidesOneDialogAPress()
+        Dim main As FrmMain = ShownMain()
+        main.handleFunctionKeysF1ToF12(Keys.F3)
+        Assert.True(MyProject.Forms.FrmColor.Visible)
+        MyProject.Forms.FrmAbout.Show()
+        main.handleFunctionKeysF1ToF12(Keys.Escape)
+        Assert.False(MyProject.Forms.FrmAbout.Visible)
+        Assert.True(MyProject.Forms.FrmColor.Visible)
+        main.handleFunctionKeysF1ToF12(Keys.Escape)
+        Assert.False(MyProject.Forms.FrmColor.Visible)
     End Sub
 End Class
