@@ -81,7 +81,7 @@ Partial Public Class FrmColor
     ''' follows any change act makes to the length of the text.
     ''' </summary>
     Private Sub forEachMatch(ByVal act As Action(Of Integer))
-        Dim rtb As RichTextBox = FrmMain.RTBMain
+        Dim rtb As RichTextBoxPrintCtrl = FrmMain.RTBMain
         Try
             Dim section() As Integer = If(chIgnoreLanguageMarkers.Checked, {0, rtb.TextLength}, FrmMain.sectionAtCaret())
             For k As Integer = 0 To 7
@@ -117,6 +117,42 @@ Partial Public Class FrmColor
 
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Visible = False
+    End Sub
+
+    Private Sub FrmColor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
+        GeneralFns.keyPressOnFrmsKludge(e)
+    End Sub
+
+    ''' <summary>
+    ''' KeyPreview is on, so Ctrl shortcuts reach the main window's handler from any of the boxes;
+    ''' Escape hides the window, as it does the Find and Replace windows.
+    ''' </summary>
+    Private Sub FrmColor_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.Escape Then Me.Visible = False
+        Select Case e.KeyCode
+            Case Keys.ShiftKey
+                Properties.pBoolShiftKeyDown = True
+            Case Keys.ControlKey
+                Properties.pBoolControlKeyDown = True
+        End Select
+        If Properties.pBoolControlKeyDown Then FrmMain.handleControlKeyboardShortcuts(e.KeyCode)
+    End Sub
+
+    Private Sub FrmColor_KeyUp(sender As Object, e As KeyEventArgs) Handles MyBase.KeyUp
+        Properties.pBoolControlKeyDown = False
+        Properties.pBoolAltKeyDown = False
+        Properties.pBoolShiftKeyDown = False
+        Properties.pBoolUpArrowKeyDown = False
+        Properties.pBoolDownArrowKeyDown = False
+    End Sub
+
+    ''' <summary>
+    ''' The window's place goes to Properties whenever it moves, so Synolix.ini keeps it whether the
+    ''' window is hidden, closed or still open when the program closes.
+    ''' </summary>
+    Private Sub FrmColor_LocationChanged(sender As Object, e As EventArgs) Handles Me.LocationChanged
+        Properties.pIntFrmColorXLocation = Left
+        Properties.pIntFrmColorYLocation = Top
     End Sub
 
     ''' <summary>

@@ -29,7 +29,7 @@ Partial Class FrmFind
         Me.btnFind = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.chReverse = New System.Windows.Forms.CheckBox
-        Me.rtfFind = New System.Windows.Forms.RichTextBox
+        Me.rtfFind = New RichTextBoxPrintCtrl
         Me.SuspendLayout()
         '
         'ChkWholeWord

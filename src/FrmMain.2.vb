@@ -2,6 +2,9 @@ Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' The ini file is read first: the colour window, created below, takes its place from it.
+        Dim settingsData As New AppData
+        settingsData.getApplicationSettingsFromINIFile()
         ' The order is the one pIntTxtBoxLastFocusedOn indexes: 0 RTBMain, 1 RichTextBox1, 2 to 17
         ' the colour window's find and replace boxes, 18 to 21 the Find, Replace and Section boxes.
         ActiveTxtBoxList.Clear()
@@ -10,8 +13,6 @@ Partial Public Class FrmMain
             FrmColor.rtfReplace0, FrmColor.rtfReplace1, FrmColor.rtfReplace2, FrmColor.rtfReplace3, FrmColor.rtfReplace4, FrmColor.rtfReplace5, FrmColor.rtfReplace6, FrmColor.rtfReplace7,
             FrmFind.rtfFind, FrmReplace.rtfFind, FrmReplace.rtfReplace, FrmSection.RTBSection})
         Properties.pIntTxtBoxLastFocusedOn = 0
-        Dim settingsData As New AppData
-        settingsData.getApplicationSettingsFromINIFile()
         Properties.pStrLanguage0 = My.Settings.pStrLanguage0
         Properties.pStrLanguage1 = My.Settings.pStrLanguage1
         Properties.pStrLanguage2 = My.Settings.pStrLanguage2

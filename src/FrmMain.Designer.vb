@@ -44,7 +44,7 @@ Partial Class FrmMain
         Me.colorPanel2 = New System.Windows.Forms.Panel()
         Me.colorPanel3 = New System.Windows.Forms.Panel()
         Me.colorPanel6 = New System.Windows.Forms.Panel()
-        Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
+        Me.RichTextBox1 = New RichTextBoxPrintCtrl()
         Me.btnBlackOut = New System.Windows.Forms.Button()
         Me.btnZoom = New System.Windows.Forms.Button()
         Me.btnPrint = New System.Windows.Forms.Button()

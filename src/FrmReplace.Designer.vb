@@ -31,8 +31,8 @@ Partial Class FrmReplace
         Me.btnFind = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.rtfFind = New System.Windows.Forms.RichTextBox()
-        Me.rtfReplace = New System.Windows.Forms.RichTextBox()
+        Me.rtfFind = New RichTextBoxPrintCtrl()
+        Me.rtfReplace = New RichTextBoxPrintCtrl()
         Me.SuspendLayout()
         '
         'ChkWholeWord

@@ -39,6 +39,28 @@ Public Class RichTextBoxPrintCtrl
     End Function
 
     ''' <summary>
+    ''' A whole word is a match with no letter or digit on either side: Mono's own whole-word search
+    ''' misses a word that punctuation follows.
+    ''' </summary>
+    Public Overloads Function Find(ByVal str As String, ByVal start As Integer, ByVal [end] As Integer, ByVal options As RichTextBoxFinds) As Integer
+        If (options And RichTextBoxFinds.WholeWord) = 0 OrElse str.Length = 0 Then Return MyBase.Find(str, start, [end], options)
+        Dim text As String = Me.Text, selStart As Integer = SelectionStart, selLength As Integer = SelectionLength
+        Dim isWordChar = Function(i As Integer) i >= 0 AndAlso i < text.Length AndAlso Char.IsLetterOrDigit(text(i))
+        options = options And Not RichTextBoxFinds.WholeWord
+        Dim found As Integer = MyBase.Find(str, start, [end], options)
+        Do While found >= 0 AndAlso (isWordChar(found - 1) OrElse isWordChar(found + str.Length))
+            If (options And RichTextBoxFinds.Reverse) = 0 Then start = found + 1 Else [end] = found + str.Length - 1
+            found = MyBase.Find(str, start, [end], options)
+        Loop
+        If found < 0 Then [Select](selStart, selLength)
+        Return found
+    End Function
+
+    Public Overloads Function Find(ByVal str As String, ByVal start As Integer, ByVal options As RichTextBoxFinds) As Integer
+        Return Find(str, start, -1, options)
+    End Function
+
+    ''' <summary>
     ''' Mono's form takes Alt+Up and Alt+Down as moves between controls; as input keys they reach
     ''' the form's KeyDown, which changes the language.
     ''' </summary>

@@ -6,7 +6,7 @@ Imports SynoLix.My
 ''' </summary>
 Public Class MainWindowTests
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
+    Friend Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
         target.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 
@@ -90,6 +90,22 @@ Public Class MainWindowTests
         Assert.False(Properties.pBoolLanguageJustChanged)
         main.handleLanguageChangeOnUpArrow()
     End Sub
+    <Fact>
+    Public Sub AltDownAndUpInTheSearchBoxesSwitchTheLanguage()
+        Dim main As FrmMain = ShownMain()
+        Dim find As FrmFind = MyProject.Forms.FrmFind
+        For Each box As RichTextBox In {main.RichTextBox1, find.rtfFind, MyProject.Forms.FrmReplace.rtfFind, MyProject.Forms.FrmReplace.rtfReplace}
+            Assert.True(CBool(GetType(Control).GetMethod("IsInputKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {Keys.Alt Or Keys.Down})))
+        Next
+        main.rbLanguage0.PerformClick()
+        Raise(find, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Alt))
+        Raise(find, "OnKeyUp", New KeyEventArgs(Keys.Down))
+        Assert.True(main.rbLanguage1.Checked)
+        Raise(find, "OnKeyDown", New KeyEventArgs(Keys.Up Or Keys.Alt))
+        Raise(find, "OnKeyUp", New KeyEventArgs(Keys.Up))
+        Assert.True(main.rbLanguage0.Checked)
+    End Sub
+
     <Fact>
     Public Sub FunctionKeyOpensTheColourWindowAndEscapeHidesOneDialogAPress()
         Dim main As FrmMain = ShownMain()

@@ -52,6 +52,33 @@ Public Class SearchTests
     End Sub
 
     <Fact>
+    Public Sub WholeWordSearchFindsAWordThatPunctuationFollows()
+        Dim main As FrmMain = shownMain("a dogma, a dog. the dogs")
+        clearedColorWindow().chkWordOnly.Checked = True
+        main.RichTextBox1.Text = "dog"
+        main.BtnBOFSearch.PerformClick()
+        Assert.Equal(11, main.RTBMain.SelectionStart)
+        main.btnEofSearch.PerformClick()
+        Assert.Equal(11, main.RTBMain.SelectionStart)
+    End Sub
+
+    <Fact>
+    Public Sub ColorWindowBoxTakesCtrlShortcutsAndEscapeHidesTheWindow()
+        Dim main As FrmMain = shownMain("")
+        main.setLanguage(0, "English (United States)")
+        Dim frm As FrmColor = clearedColorWindow()
+        frm.rtfFind0.Text = "e"
+        frm.rtfFind0.Select(1, 0)
+        MainWindowTests.Raise(frm.rtfFind0, "OnGotFocus", EventArgs.Empty)
+        MainWindowTests.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.ControlKey Or Keys.Control))
+        MainWindowTests.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.OemQuestion Or Keys.Control))
+        MainWindowTests.Raise(frm, "OnKeyUp", New KeyEventArgs(Keys.ControlKey))
+        Assert.Equal("é", frm.rtfFind0.Text)
+        MainWindowTests.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+        Assert.False(frm.Visible)
+    End Sub
+
+    <Fact>
     Public Sub ColorWindowColoursEachRowsWordsInTheRowsColour()
         Dim main As FrmMain = shownMain("red and green")
         Dim frm As FrmColor = clearedColorWindow()
@@ -88,14 +115,14 @@ Public Class SearchTests
 
     <Fact>
     Public Sub ReplaceKeepsToMatchCaseAndWholeWord()
-        Dim main As FrmMain = shownMain("cat Cat category")
+        Dim main As FrmMain = shownMain("cat Cat category, a cat.")
         Dim frm As FrmColor = clearedColorWindow()
         frm.chkMatchCase.Checked = True
         frm.chkWordOnly.Checked = True
         frm.rtfFind0.Text = "cat"
         frm.rtfReplace0.Text = "dog"
         frm.btnReplace.PerformClick()
-        Assert.Equal("dog Cat category", main.RTBMain.Text)
+        Assert.Equal("dog Cat category, a dog.", main.RTBMain.Text)
     End Sub
 
     <Fact>
