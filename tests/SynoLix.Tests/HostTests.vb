@@ -29,6 +29,9 @@ Public Class HostTests
         Dim main As FrmMain = MyProject.Forms.FrmMain
         main.RTBMain.WordWrap = True
         main.RTBMain.Text = String.Join(" ", Enumerable.Repeat("word", 3000))
+        main.RTBMain.Select(5, 4)
+        main.RTBMain.SelectionFont = New Font(main.RTBMain.Font, FontStyle.Bold)
+        main.RTBMain.SelectionColor = Color.Red
         Dim controller As New BitmapPages
         With main.PrintDocument1
             .DefaultPageSettings.PaperSize = New PaperSize("A4", 827, 1169)
@@ -38,6 +41,9 @@ Public Class HostTests
             .Print()
         End With
         Assert.InRange(controller.Pages.Count, 2, 20)
+        ' The second word is printed red.
+        Dim page1 As Bitmap = controller.Pages(0)
+        Assert.True(Enumerable.Range(0, page1.Width * 300).Any(Function(p) page1.GetPixel(p Mod page1.Width, p \ page1.Width).ToArgb() = Color.Red.ToArgb()))
     End Sub
     <Fact>
     Public Sub SpeakReadsTheSelectionAtTheChosenRateAndVolume()
