@@ -1,5 +1,6 @@
-' Stand-in for System.Speech, which Mono lacks: one en-US voice, and a synthesizer that writes the
-' text it would speak to standard output and keeps its state through pause, resume and cancel.
+' Stand-in for System.Speech, which Mono lacks, with only the members SynoLix calls: one en-US
+' voice, and a synthesizer that speaks with Debian's espeak-ng and writes each text it hands on to
+' standard output.
 
 Namespace System.Speech.AudioFormat
     Public Enum EncodingFormat
@@ -19,18 +20,11 @@ Namespace System.Speech.Synthesis
     End Enum
 
     Public Enum VoiceGender
-        NotSet
-        Male
-        Female
-        Neutral
+        Neutral = 3
     End Enum
 
     Public Enum VoiceAge
-        NotSet
-        Child = 10
-        Teen = 15
         Adult = 30
-        Senior = 65
     End Enum
 
     Public Class VoiceInfo
@@ -38,7 +32,7 @@ Namespace System.Speech.Synthesis
         Public ReadOnly Property Culture As CultureInfo = New CultureInfo("en-US")
         Public ReadOnly Property Age As VoiceAge = VoiceAge.Adult
         Public ReadOnly Property Gender As VoiceGender = VoiceGender.Neutral
-        Public ReadOnly Property Description As String = "Writes the spoken text to standard output"
+        Public ReadOnly Property Description As String = "Speaks with espeak-ng"
         Public ReadOnly Property Id As String = "StandIn_enUS"
         Public ReadOnly Property SupportedAudioFormats As New ReadOnlyCollection(Of System.Speech.AudioFormat.SpeechAudioFormatInfo)({New System.Speech.AudioFormat.SpeechAudioFormatInfo()})
         Public ReadOnly Property AdditionalInfo As IDictionary(Of String, String) = New Dictionary(Of String, String)
@@ -49,12 +43,25 @@ Namespace System.Speech.Synthesis
         Public ReadOnly Property Enabled As Boolean = True
     End Class
 
+    ''' <summary>
+    ''' Each text is spoken by an espeak-ng process at 175 + 8 * Rate words a minute (95 to 255;
+    ''' 175 is espeak-ng's default) and at amplitude Volume (0 to 100; espeak-ng's default is 100).
+    ''' Pause and Resume stop and continue that process, and cancelling kills it. A new text
+    ''' replaces speech that is still running or paused instead of queueing behind it. espeak-ng's
+    ''' own output is discarded; with no sound device it ends at once.
+    ''' </summary>
     Public Class SpeechSynthesizer
-        Implements IDisposable
-
         Public Property Rate As Integer
         Public Property Volume As Integer = 100
-        Public ReadOnly Property State As SynthesizerState = SynthesizerState.Ready
+        Private speaker As Process
+        Private paused As Boolean
+
+        Public ReadOnly Property State As SynthesizerState
+            Get
+                If speaker Is Nothing OrElse speaker.HasExited Then Return SynthesizerState.Ready
+                Return If(paused, SynthesizerState.Paused, SynthesizerState.Speaking)
+            End Get
+        End Property
 
         Public Function GetInstalledVoices() As ReadOnlyCollection(Of InstalledVoice)
             Return New ReadOnlyCollection(Of InstalledVoice)({New InstalledVoice()})
@@ -66,22 +73,49 @@ Namespace System.Speech.Synthesis
 
         Public Sub SpeakAsync(ByVal textToSpeak As String)
             Console.WriteLine("[speech rate=" & Rate & " volume=" & Volume & "] " & textToSpeak)
-            _State = SynthesizerState.Speaking
+            SpeakAsyncCancelAll()
+            Dim start As New ProcessStartInfo("espeak-ng", "--stdin -s " & (175 + 8 * Rate) & " -a " & Volume)
+            start.UseShellExecute = False
+            start.RedirectStandardInput = True
+            start.RedirectStandardOutput = True
+            start.RedirectStandardError = True
+            speaker = Process.Start(start)
+            speaker.BeginOutputReadLine()
+            speaker.BeginErrorReadLine()
+            ' The text goes to standard input, as UTF-8, so none of it is read as an option.
+            Dim bytes As Byte() = Encoding.UTF8.GetBytes(textToSpeak)
+            Try
+                speaker.StandardInput.BaseStream.Write(bytes, 0, bytes.Length)
+                speaker.StandardInput.Close()
+            Catch ex As IOException
+                ' espeak-ng ended before reading it all, e.g. for want of a sound device.
+            End Try
         End Sub
 
         Public Sub Pause()
-            If _State = SynthesizerState.Speaking Then _State = SynthesizerState.Paused
+            If State = SynthesizerState.Speaking Then
+                Process.Start("kill", "-STOP " & speaker.Id).WaitForExit()
+                paused = True
+            End If
         End Sub
 
         Public Sub [Resume]()
-            If _State = SynthesizerState.Paused Then _State = SynthesizerState.Speaking
+            If State = SynthesizerState.Paused Then
+                Process.Start("kill", "-CONT " & speaker.Id).WaitForExit()
+                paused = False
+            End If
         End Sub
 
         Public Sub SpeakAsyncCancelAll()
-            _State = SynthesizerState.Ready
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
+            If State <> SynthesizerState.Ready Then
+                Try
+                    speaker.Kill()
+                Catch ex As Exception When speaker.HasExited
+                    ' It ended on its own meanwhile.
+                End Try
+            End If
+            speaker = Nothing
+            paused = False
         End Sub
     End Class
 End Namespace
