@@ -8,7 +8,8 @@ Partial Public Class FrmMain
     ''' open), No discards them; False means stop: Cancel, or a Save As that was cancelled.
     ''' </summary>
     Private Function textMayBeDiscarded() As Boolean
-        If Not Properties.pBoolRTBModified Then Return True
+        ' Reading RTBMain.Modified also moves a change made with the mouse into pBoolRTBModified.
+        If Not (Properties.pBoolRTBModified Or RTBMain.Modified) Then Return True
         Select Case MsgBox("The text has changed. Save it first?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "SynoLix")
             Case MsgBoxResult.Yes
                 ToolStripMenuItemSave.PerformClick()
@@ -71,7 +72,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ToolStripMenuItemExit_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemExit.Click
-        If textMayBeDiscarded() Then Me.Close()
+        Me.Close()
     End Sub
 
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
@@ -198,6 +199,8 @@ Partial Public Class FrmMain
     Private Sub colorPanel_Click(sender As System.Object, e As System.EventArgs) Handles btnBlackOut.Click, colorPanel0.Click, colorPanel1.Click, colorPanel2.Click, colorPanel3.Click, colorPanel4.Click, colorPanel5.Click, colorPanel6.Click, colorPanel7.Click
         Try
             RTBMain.SelectionColor = sender.BackColor
+            ' Mono's RichTextBox does not count a change of colour as a change of the text.
+            RTBMain.Modified = True
         Catch ex As Exception
             FIO.reportError("Error:" & ex.StackTrace & ". . . ." & vbNewLine _
                                         & Err.Description & vbNewLine & " Exception:  " & ex.ToString())

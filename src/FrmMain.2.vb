@@ -23,6 +23,11 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub FrmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Exit and btnClose close the window as well, so the unsaved-changes question is asked here.
+        If Not textMayBeDiscarded() Then
+            e.Cancel = True
+            Return
+        End If
         My.Settings.pStrLanguage0 = Properties.pStrLanguage0
         My.Settings.pStrLanguage1 = Properties.pStrLanguage1
         My.Settings.pStrLanguage2 = Properties.pStrLanguage2
@@ -80,6 +85,8 @@ Partial Public Class FrmMain
         Dim box As RichTextBox = ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn)
         If Clipboard.ContainsData(DataFormats.Rtf) Then
             box.SelectedRtf = CStr(Clipboard.GetData(DataFormats.Rtf))
+            ' Mono's RichTextBox does not count pasted rich text as a change.
+            box.Modified = True
         ElseIf Clipboard.ContainsText() Then
             box.SelectedText = Clipboard.GetText()
         End If

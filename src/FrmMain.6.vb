@@ -535,9 +535,10 @@ Partial Public Class FrmMain
 
             'Print next page
             If pageNumber = 1 Then
-                ' Page 1 always starts at character 0 and uses the measured count. Later pages
-                ' print the range b to f.
+                ' Page 1 always starts at character 0 and uses the measured count; the next page
+                ' starts where its printing ended. Later pages print the range b to f.
                 d = RTBMain.Print(0, d, e)
+                f = d
             Else
                 f = RTBMain.Print(b, f, e)
                 If d = 0 Then

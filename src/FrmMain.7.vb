@@ -122,7 +122,7 @@ Partial Public Class FrmMain
     ''' Items are matched by their exact, case-sensitive Text. An item whose text is not listed
     ''' here, for example after renaming or translating it, does nothing.
     ''' </summary>
-    Private Sub ContextMenuStrip1_ItemClicked(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub ContextMenuStrip1_ItemClicked(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContextMenuStrip1.ItemClicked
         Dim itemText As String = e.ClickedItem.Text
         If (itemText = "Cut") Then
             ToolStripMenuItemCut.PerformClick()

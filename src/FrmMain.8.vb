@@ -29,7 +29,11 @@ Partial Public Class FrmMain
         LastCursorLocation = RTBMain.SelectionStart
     End Sub
 
-    Private Sub RTBMain_KeyUp(sender As Object, e As KeyEventArgs) Handles RTBMain.KeyUp
+    ''' <summary>
+    ''' A change made with the keys or the mouse marks the text as modified for the unsaved-changes
+    ''' question.
+    ''' </summary>
+    Private Sub RTBMain_KeyUp(sender As Object, e As EventArgs) Handles RTBMain.KeyUp, RTBMain.ModifiedChanged
         If RTBMain.Modified Then
             Properties.pBoolRTBModified = True
             RTBMain.Modified = False

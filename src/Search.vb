@@ -253,8 +253,9 @@ Public Class Search
             For Each aItem In Matchislist
                 ' Each match is paired, in order, with the next queued title. If there are more
                 ' matches than titles, Dequeue throws, the Catch reports it, and the searches file
-                ' is left unwritten.
-                tempText += "item" + CStr(entryNumber) + "=" + tempTextQueue.Dequeue() + aItem + vbCrLf + "Eº§" + vbCrLf
+                ' is left unwritten. The match's own first line, its old itemN=title, gives way to
+                ' the new one.
+                tempText += "item" + CStr(entryNumber) + "=" + tempTextQueue.Dequeue() + aItem.Substring(aItem.IndexOf(vbLf) + 1) + vbCrLf + "Eº§" + vbCrLf
                 entryNumber += 1
             Next
 

@@ -2,10 +2,26 @@ Imports SynoLix.My
 
 ''' <summary>
 ''' The main window's File, Edit, Format and dialog commands, pressed as the user presses them.
-''' No test takes a path that shows a modal dialog: saves go to a file already open, and the text
-''' is left unmodified before New and Exit.
+''' Saves go to a file already open, and the text is left unmodified before New and Exit, but
+''' where a test means a question to be asked.
 ''' </summary>
 Public Class FileEditFormatTests
+
+    ''' <summary>
+    ''' Hands the next window that the program shows modally, a message box or a file dialog, to
+    ''' answer, from a timer that runs inside that window's message loop.
+    ''' </summary>
+    Friend Shared Sub WhenADialogShows(ByVal answer As Action(Of Form))
+        Dim shown As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
+        Dim timer As New Timer With {.Interval = 300}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso Not shown.Contains(f))
+                                   If dialog Is Nothing Then Return
+                                   timer.Dispose()
+                                   answer(dialog)
+                               End Sub
+        timer.Start()
+    End Sub
 
     ''' <summary>
     ''' The shown main window with RTBMain as the last focused box, holding text.
@@ -66,6 +82,33 @@ Public Class FileEditFormatTests
         Properties.pBoolRTBModified = False
         main.btnClose.PerformClick()
         Assert.True(main.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeMadeWithTheMouseIsAskedAboutAndCancelKeepsTheWindow()
+        Dim main As FrmMain = mainWithText("keep me")
+        Properties.pBoolRTBModified = False
+        main.ToolStripMenuItemSelectAll.PerformClick()
+        main.ToolStripMenuItemCut.PerformClick()
+        Dim question As String = Nothing
+        WhenADialogShows(Sub(dialog)
+                             question = dialog.Text
+                             dialog.Close()
+                         End Sub)
+        main.btnClose.PerformClick()
+        Assert.Equal("SynoLix", question)
+        Assert.False(main.IsDisposed)
+        Properties.pBoolRTBModified = False
+    End Sub
+
+    <Fact>
+    Public Sub RightClickMenuCutsAndPastesAsTheEditMenuDoes()
+        Dim main As FrmMain = mainWithText("alpha beta")
+        main.RTBMain.Select(6, 4)
+        MainWindowTests.Raise(main.ContextMenuStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(main.CutToolStripMenuItem))
+        Assert.Equal("alpha ", main.RTBMain.Text)
+        MainWindowTests.Raise(main.ContextMenuStrip1, "OnItemClicked", New ToolStripItemClickedEventArgs(main.PasteToolStripMenuItem))
+        Assert.Equal("alpha beta", main.RTBMain.Text)
     End Sub
 
     <Fact>

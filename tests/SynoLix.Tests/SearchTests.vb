@@ -169,6 +169,33 @@ Public Class SearchTests
     End Sub
 
     ''' <summary>
+    ''' File > Import Searches, answering its file dialog with an exported file, adds its entry to
+    ''' Searches.dat, each entry with one itemN=title line. Searches.dat is put back as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub ImportAddsTheEntriesWithOneItemLineEach()
+        Dim dataPath As String = FrmMain.SearchesDatPath
+        Dim importPath As String = Path.Combine(Path.GetTempPath(), "SearchTestsImport.dat")
+        Dim saved() As Byte = If(File.Exists(dataPath), File.ReadAllBytes(dataPath), Nothing)
+        Dim FIO As New FileIO
+        Dim main As FrmMain = shownMain("")
+        Try
+            For Each entry In {({dataPath, "SearchTests Own"}), ({importPath, "SearchTests Imported"})}
+                FIO.writeFile(entry(0), "itemTitle0=" & entry(1) & vbCrLf & "Eº§" & vbCrLf & "item0=" & entry(1) & vbCrLf & "find0=x" & vbCrLf & "Eº§" & vbCrLf, False)
+            Next
+            FileEditFormatTests.WhenADialogShows(Sub(dialog)
+                                                     dialog.Controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = importPath
+                                                     dialog.Controls.OfType(Of Button).First(Function(button) button.Text = "Open").PerformClick()
+                                                 End Sub)
+            main.ToolStripMenuItemImportSearches.PerformClick()
+            Dim lines() As String = FIO.readFile(dataPath, True).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Equal({"item0=SearchTests Own", "item1=SearchTests Imported"}, lines.Where(Function(line) line.StartsWith("item") AndAlso Not line.StartsWith("itemTitle")))
+        Finally
+            If saved Is Nothing Then File.Delete(dataPath) Else File.WriteAllBytes(dataPath, saved)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A second save after Get Searches was shown must still be listed there, and kept when it
     ''' closes and rewrites the file. Searches.dat is put back as it was.
     ''' </summary>
