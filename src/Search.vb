@@ -164,6 +164,7 @@ Public Class Search
         Try
             ' The backup runs first and has no Try of its own, so a failure there jumps to the
             ' Catch before Searches.dat is rewritten.
+            FIO.createDirectoryIfItDoesNotExist(SearchesDataPath)
             backUpOriginalDatFiles()
 
             entryNumber = 0

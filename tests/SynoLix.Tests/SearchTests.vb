@@ -178,6 +178,7 @@ Public Class SearchTests
         Dim importPath As String = Path.Combine(Path.GetTempPath(), "SearchTestsImport.dat")
         Dim saved() As Byte = If(File.Exists(dataPath), File.ReadAllBytes(dataPath), Nothing)
         Dim FIO As New FileIO
+        FIO.createDirectoryIfItDoesNotExist(dataPath)
         Dim main As FrmMain = shownMain("")
         Try
             For Each entry In {({dataPath, "SearchTests Own"}), ({importPath, "SearchTests Imported"})}
