@@ -54,9 +54,8 @@ Public Class AppData
             ' written twice, once under each spelling.
             DFK.keyStr_LastBackUpCount = "LastBackupCount=" & pIntLastBackUpCount & vbCrLf
             backColor = DFK.keyStr_FrmMainRTBBackColor & DFK.keyStr_FrmColorXLocation & DFK.keyStr_FrmColorYLocation & DFK.keyStr_FrmSectionXLocation & DFK.keyStr_FrmSectionYLocation & DFK.keyStr_FrmSectionWidth & DFK.keyStr_FrmSectionHeight & DFK.keyStr_LastBackUpCount
-            ' The stamp has no trailing line break, so keyStr is appended to the same line and
-            ' becomes the tail of the BuildDateTime value when the file is read back.
-            backColor &= buildDateTimeString
+            ' The stamp gets its own line, so keyStr does not become the tail of its value.
+            backColor &= buildDateTimeString & vbCrLf
             configDataFromKeys = showOrHide & backColor & keyStr & vbCrLf
             ' Makes sure the folder exists before writing the file.
             FIO.createDirectoryIfItDoesNotExist(FrmMain.Synolix_INI_Path)
@@ -130,16 +129,15 @@ Public Class AppData
                                     pColor_BackColor = Color.LightGray
                                 End If
                             Case "FrmColorXLocation"
-                                ' Math.Abs turns a stored negative into a positive, so "-15" loads
-                                ' as 15. Positions and sizes are therefore never negative after
-                                ' loading.
-                                If Y.Length > 0 Then pIntFrmColorXLocation = Math.Abs(CInt(Y)) Else pIntFrmColorXLocation = 40
+                                ' Positions keep their sign, so a window left of or above the
+                                ' primary screen goes back there; Math.Abs makes sizes positive.
+                                If Y.Length > 0 Then pIntFrmColorXLocation = CInt(Y) Else pIntFrmColorXLocation = 40
                             Case "FrmColorYLocation"
-                                If Y.Length > 0 Then pIntFrmColorYLocation = Math.Abs(CInt(Y)) Else pIntFrmColorYLocation = 40
+                                If Y.Length > 0 Then pIntFrmColorYLocation = CInt(Y) Else pIntFrmColorYLocation = 40
                             Case "FrmSectionXLocation"
-                                If Y.Length > 0 Then pIntFrmSectionXLocation = Math.Abs(CInt(Y)) Else pIntFrmSectionXLocation = 200
+                                If Y.Length > 0 Then pIntFrmSectionXLocation = CInt(Y) Else pIntFrmSectionXLocation = 200
                             Case "FrmSectionYLocation"
-                                If Y.Length > 0 Then pIntFrmSectionYLocation = Math.Abs(CInt(Y)) Else pIntFrmSectionYLocation = 100
+                                If Y.Length > 0 Then pIntFrmSectionYLocation = CInt(Y) Else pIntFrmSectionYLocation = 100
                             Case "FrmSectionWidth"
                                 If Y.Length > 0 Then pIntFrmSectionWidth = Math.Abs(CInt(Y)) Else pIntFrmSectionWidth = 200
                             Case "FrmSectionHeight"
@@ -214,13 +212,13 @@ Public Class AppData
                         pColor_BackColor = Color.LightGray
                     End If
                 Case "FrmColorXLocation"
-                    If attributeValue.Length > 0 Then pIntFrmColorXLocation = Math.Abs(CInt(attributeValue)) Else pIntFrmColorXLocation = 40
+                    If attributeValue.Length > 0 Then pIntFrmColorXLocation = CInt(attributeValue) Else pIntFrmColorXLocation = 40
                 Case "FrmColorYLocation"
-                    If attributeValue.Length > 0 Then pIntFrmColorYLocation = Math.Abs(CInt(attributeValue)) Else pIntFrmColorYLocation = 40
+                    If attributeValue.Length > 0 Then pIntFrmColorYLocation = CInt(attributeValue) Else pIntFrmColorYLocation = 40
                 Case "FrmSectionXLocation"
-                    If attributeValue.Length > 0 Then pIntFrmSectionXLocation = Math.Abs(CInt(attributeValue)) Else pIntFrmSectionXLocation = 200
+                    If attributeValue.Length > 0 Then pIntFrmSectionXLocation = CInt(attributeValue) Else pIntFrmSectionXLocation = 200
                 Case "FrmSectionYLocation"
-                    If attributeValue.Length > 0 Then pIntFrmSectionYLocation = Math.Abs(CInt(attributeValue)) Else pIntFrmSectionYLocation = 100
+                    If attributeValue.Length > 0 Then pIntFrmSectionYLocation = CInt(attributeValue) Else pIntFrmSectionYLocation = 100
                 Case "FrmSectionWidth"
                     If attributeValue.Length > 0 Then pIntFrmSectionWidth = Math.Abs(CInt(attributeValue)) Else pIntFrmSectionWidth = 200
                 Case "FrmSectionHeight"

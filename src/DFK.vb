@@ -18,8 +18,8 @@ Public Class DFK
     Public Shared keyStr_AlwaysUseWhiteBackgroundColorForPrinting As String = "AlwaysUseWhiteBackgroundColorForPrinting="
 
 
-    Public Shared keyStr_FrmMainXLocation As String = "FrmColorXLocation="
-    Public Shared keyStr_FrmMainYLocation As String = "FrmColorYLocation="
+    Public Shared keyStr_FrmMainXLocation As String = "FrmMainXLocation="
+    Public Shared keyStr_FrmMainYLocation As String = "FrmMainYLocation="
     Public Shared keyStr_FrmMainWidth As String = "FrmMainWidth="
     Public Shared keyStr_FrmMainHeight As String = "FrmMainHeight="
     Public Shared keyStr_FrmMainRTBSelectionStart As String = "FrmMainRTBSelectionStart="

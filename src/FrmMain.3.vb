@@ -70,7 +70,7 @@ Partial Public Class FrmMain
         Try
             f = New FileInfo(filePath)
             FIO.createDirectoryIfItDoesNotExist(f.Directory.FullName())
-            FIO.createFileIfItDoesNotExist(SearchesDatPath)
+            FIO.createFileIfItDoesNotExist(filePath)
             ' Enumeration runs from the top, so index 0 is always the newest entry.
             For Each hst As History In historyStack
                 histString = histString & "itemTitle" & Convert.ToString(indexCounter) & "=" & hst.itemTitle & vbCrLf

@@ -331,9 +331,9 @@ Partial Public Class FrmMain
         Try
             ' The label shows only the part before the region. InStr gives the 1-based position of
             ' " (" and LSet cuts or pads to that length, so "French (France)" with " (" at 7
-            ' becomes "French " with its trailing space. A name without " (" gives 0 and a blank
-            ' label.
-            rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " ("))
+            ' becomes "French " with its trailing space. A name without " (" is searched with " ("
+            ' on its end, so "French" becomes "French ".
+            rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0 & " (", " ("))
 
             setLanguage(0, Properties.pStrLanguage0)
             Properties.pStrCurrentLanguage = Properties.pStrLanguage0
@@ -357,7 +357,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub rbLanguage1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLanguage1.Click
         Try
-            rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " ("))
+            rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1 & " (", " ("))
 
             setLanguage(1, Properties.pStrLanguage1)
             Properties.pStrCurrentLanguage = Properties.pStrLanguage1
@@ -378,7 +378,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub rbLanguage2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLanguage2.Click
         Try
-            rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " ("))
+            rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2 & " (", " ("))
             setLanguage(2, Properties.pStrLanguage2)
             Properties.pStrCurrentLanguage = Properties.pStrLanguage2
             rbLanguage2.Checked = True

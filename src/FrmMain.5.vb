@@ -18,15 +18,15 @@ Partial Public Class FrmMain
             Case rbLanguage0.Checked
                 ' LSet pads or cuts the name to the 1-based position of " (", so the trailing
                 ' space is kept. For example, "French (France)" has " (" at 7, so the label
-                ' becomes "French ". A name without " (" makes InStr return 0, which gives an
-                ' empty label. setLanguage still receives the full name.
-                rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " ("))
+                ' becomes "French ". A name without " (" is searched with " (" on its end, so it
+                ' keeps the whole name and a space. setLanguage still receives the full name.
+                rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0 & " (", " ("))
                 setLanguage(0, Properties.pStrLanguage0)
             Case rbLanguage1.Checked
-                rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " ("))
+                rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1 & " (", " ("))
                 setLanguage(1, Properties.pStrLanguage1)
             Case Else
-                rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " ("))
+                rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2 & " (", " ("))
                 setLanguage(2, Properties.pStrLanguage2)
         End Select
         ' This pairs with the Shift branch of KeyDown: Shift shows the right-pointing marks on
@@ -186,17 +186,17 @@ Partial Public Class FrmMain
         Select Case I
             Case 0
                 rbLanguage1.Checked = True
-                rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " ("))
+                rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1 & " (", " ("))
                 setLanguage(1, Properties.pStrLanguage1)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage1
             Case 1
                 rbLanguage2.Checked = True
-                rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " ("))
+                rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2 & " (", " ("))
                 setLanguage(2, Properties.pStrLanguage2)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage2
             Case 2
                 rbLanguage0.Checked = True
-                rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " ("))
+                rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0 & " (", " ("))
                 setLanguage(0, Properties.pStrLanguage0)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage0
         End Select
@@ -219,17 +219,17 @@ Partial Public Class FrmMain
         Select Case I
             Case 0
                 rbLanguage2.Checked = True
-                rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " ("))
+                rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2 & " (", " ("))
                 setLanguage(2, Properties.pStrLanguage2)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage2
             Case 1
                 rbLanguage0.Checked = True
-                rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " ("))
+                rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0 & " (", " ("))
                 setLanguage(0, Properties.pStrLanguage0)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage0
             Case 2
                 rbLanguage1.Checked = True
-                rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " ("))
+                rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1 & " (", " ("))
                 setLanguage(1, Properties.pStrLanguage1)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage1
         End Select

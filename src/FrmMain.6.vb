@@ -196,6 +196,7 @@ Partial Public Class FrmMain
             ' the user instead of being reported.
             ' Mono's Process.Start of an address never reaches xdg-open, so on Unix xdg-open is named.
             If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", strWebAddress) Else Process.Start(strWebAddress)
+            Web.Dispose()
         Catch ex As Exception
             MsgBox("Unable to proceed to this web address, you may not have a default web browser designated.")
         End Try
@@ -329,7 +330,8 @@ Partial Public Class FrmMain
 
         Dim strHighlightCommand As String = "\highlight"
         Dim rtf_output As String = RTBMain.Rtf
-        For i = 0 To 20
+        ' From 20 down, so that \highlight1 is not taken out of \highlight12 and leaves its 2.
+        For i = 20 To 0 Step -1
             rtf_output = rtf_output.Replace(strHighlightCommand & CStr(i), "")
             strHighlightCommand = "\highlight"
         Next
@@ -456,18 +458,25 @@ Partial Public Class FrmMain
             If RTBMain.WordWrap = False Then
                 strFormat = New StringFormat(StringFormatFlags.NoWrap)
                 strFormat.Trimming = StringTrimming.EllipsisWord
+                ' Pages before FromPage are skipped, a page of lines each.
+                If pageNumber < FromPage Then
+                    h += (FromPage - pageNumber) * intLinesPerPage
+                    pageNumber = FromPage
+                End If
                 Dim intI As Int32 = Math.Min(h + intLinesPerPage - 1, RTBMain.Lines.Length - 1)
                 For i As Int32 = h To intI
                     ' Each line gets its own rectangle one font height tall, so a long line is
                     ' trimmed with an ellipsis and does not run into the next line.
                     e.Graphics.DrawString(RTBMain.Lines(i), objFont, Brushes.Black, New RectangleF(intXMargin, intYMargin + objFont.Height * (i - h), intWidth, objFont.Height), strFormat)
                 Next
-                ' Increment line numbers
+                ' Increment line and page numbers
                 h = h + intLinesPerPage
-                If h >= RTBMain.Lines.Length Then
+                pageNumber = pageNumber + 1
+                If h >= RTBMain.Lines.Length Or PrintDocument1.PrinterSettings.ToPage < pageNumber Then
                     e.HasMorePages = False
                     h = 0
                     pageNumber = 1
+                    FromPage = 1
                 Else
                     e.HasMorePages = True
                 End If

@@ -86,6 +86,7 @@ Partial Public Class FrmMain
 
             Dim voicInfo = info
 
+            voiceInfoText &= "Voice Information - " & vbCrLf
             voiceInfoText &= " Name:          " & info.Name & vbCrLf
             voiceInfoText &= " Culture:       " & info.Culture.ToString() & vbCrLf
             voiceInfoText &= " Age:           " & info.Age & vbCrLf
@@ -99,7 +100,7 @@ Partial Public Class FrmMain
                 voiceInfoText &= " No supported audio formats found" & vbCrLf
             End If
 
-            voiceInfoText = "Voice Information - " & vbCrLf & voiceInfoText & vbCrLf
+            voiceInfoText &= vbCrLf
 
             For Each key As String In info.AdditionalInfo.Keys
                 voiceInfoText &= String.Format(" {0}: {1}", key, info.AdditionalInfo(key)) & vbLf
@@ -111,11 +112,12 @@ Partial Public Class FrmMain
             FrmSection.RTBSection.Text = voiceInfoText & vbCrLf & " End of list . . . . Voice count = " & count
 
         Next
+        synth.Dispose()
         ' With no voices the loop never runs, so only the footer is written.
         If count = 0 Then FrmSection.RTBSection.Text = vbCrLf & " End of list . . . . Voice count = 0"
 
         FrmSection.Show()
-        Me.AddOwnedForm(FrmFind)
+        Me.AddOwnedForm(FrmSection)
     End Sub
 
     ''' <summary>
@@ -183,11 +185,11 @@ Partial Public Class FrmMain
     Public Sub setNewlyOpenedFileSettings()
         Try
             ' LSet keeps the setting up to and including its first space, so a value of "English
-            ' (US)" gives "English " (InStr finds the space at position 8). With no space, InStr
-            ' returns 0 and the button text becomes empty.
-            rbLanguage0.Text = LSet(My.Settings.pStrLanguage0, InStr(My.Settings.pStrLanguage0, " "))
-            rbLanguage1.Text = LSet(My.Settings.pStrLanguage1, InStr(My.Settings.pStrLanguage1, " "))
-            rbLanguage2.Text = LSet(My.Settings.pStrLanguage2, InStr(My.Settings.pStrLanguage2, " "))
+            ' (US)" gives "English " (InStr finds the space at position 8). With no space, the one
+            ' added on the end is found, so the whole name and a space are kept.
+            rbLanguage0.Text = LSet(My.Settings.pStrLanguage0, InStr(My.Settings.pStrLanguage0 & " ", " "))
+            rbLanguage1.Text = LSet(My.Settings.pStrLanguage1, InStr(My.Settings.pStrLanguage1 & " ", " "))
+            rbLanguage2.Text = LSet(My.Settings.pStrLanguage2, InStr(My.Settings.pStrLanguage2 & " ", " "))
             ' The window bounds are applied straight from the settings and are not checked against
             ' the current screens.
             Me.Left = My.Settings.pIntFrmMainXLocation

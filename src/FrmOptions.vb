@@ -164,18 +164,19 @@ Public Class FrmOptions
         ' If a display language is not assigned to a object variable, then
         '   the current values will disappear once the form closes. 
         ' Therefore, reassign the current language to all 3 objects variables
-        ' A combo that shows no language (its language is not installed here) keeps the old one.
+        ' The selected item holds the whole name; the combo's text is the shortened one. A combo
+        ' with no language selected (its language is not installed here) keeps the old one.
 
-        If cmbLanguage0.Text <> "" Then Properties.pStrLanguage0 = cmbLanguage0.Text
+        If cmbLanguage0.SelectedItem IsNot Nothing Then Properties.pStrLanguage0 = cmbLanguage0.SelectedItem.ToString
         ' The label keeps the name up to and including its first space, as in the combobox
-        ' handlers.
-        FrmMain.rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " "))
+        ' handlers, or the whole name and a space where it has none.
+        FrmMain.rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0 & " ", " "))
 
-        If cmbLanguage1.Text <> "" Then Properties.pStrLanguage1 = cmbLanguage1.Text
-        FrmMain.rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " "))
+        If cmbLanguage1.SelectedItem IsNot Nothing Then Properties.pStrLanguage1 = cmbLanguage1.SelectedItem.ToString
+        FrmMain.rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1 & " ", " "))
 
-        If cmbLanguage2.Text <> "" Then Properties.pStrLanguage2 = cmbLanguage2.Text
-        FrmMain.rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " "))
+        If cmbLanguage2.SelectedItem IsNot Nothing Then Properties.pStrLanguage2 = cmbLanguage2.SelectedItem.ToString
+        FrmMain.rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2 & " ", " "))
 
         ' Set the other miscellaneous checkbox immediately
         Properties.pBoolFrmOptionsOpenFromLastLocation = Me.chkOpenFromLastLocation.Checked

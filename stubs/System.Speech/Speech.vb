@@ -117,5 +117,10 @@ Namespace System.Speech.Synthesis
             speaker = Nothing
             paused = False
         End Sub
+
+        ''' <summary>Ends speech that is still running or paused.</summary>
+        Public Sub Dispose()
+            SpeakAsyncCancelAll()
+        End Sub
     End Class
 End Namespace

@@ -45,6 +45,28 @@ Public Class HostTests
         Dim page1 As Bitmap = controller.Pages(0)
         Assert.True(Enumerable.Range(0, page1.Width * 300).Any(Function(p) page1.GetPixel(p Mod page1.Width, p \ page1.Width).ToArgb() = Color.Red.ToArgb()))
     End Sub
+
+    <Fact>
+    Public Sub UnwrappedPrintKeepsToThePageRange()
+        Dim main As FrmMain = MyProject.Forms.FrmMain
+        main.RTBMain.WordWrap = False
+        ' Page 2 alone has text: a page holds the printable height over the font's height in lines.
+        Dim perPage As Integer = CInt(Math.Round((1169 - 200) / main.RTBMain.Font.Height))
+        main.RTBMain.Text = String.Join(vbLf, Enumerable.Range(0, perPage * 3).Select(Function(i) If(i \ perPage = 1, "Page two", "")))
+        Dim controller As New BitmapPages
+        GetType(FrmMain).GetField("printPassOne", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(main, True)
+        With main.PrintDocument1
+            .DefaultPageSettings.PaperSize = New PaperSize("A4", 827, 1169)
+            .PrinterSettings.FromPage = 2
+            .PrinterSettings.ToPage = 2
+            .PrintController = controller
+            .Print()
+        End With
+        main.RTBMain.WordWrap = True
+        Assert.Equal(1, controller.Pages.Count)
+        Dim page As Bitmap = controller.Pages(0)
+        Assert.True(Enumerable.Range(0, page.Width * 300).Any(Function(p) page.GetPixel(p Mod page.Width, p \ page.Width).GetBrightness() < 0.5))
+    End Sub
     <Fact>
     Public Sub SpeakReadsTheSelectionAtTheChosenRateAndVolume()
         Dim main As FrmMain = MyProject.Forms.FrmMain

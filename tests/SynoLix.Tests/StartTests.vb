@@ -31,6 +31,21 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub OptionsKeepTheWholeNameOfAChosenLanguage()
+        Dim main As FrmMain = MyProject.Forms.FrmMain
+        main.Show()
+        Dim before As String = Properties.pStrLanguage0
+        main.ToolStripMenuItemOptions.PerformClick()
+        Dim options As FrmOptions = MyProject.Forms.FrmOptions
+        options.cmbLanguage0.SelectedItem = "Latin (Ancient)"
+        options.Close()
+        Assert.Equal("Latin (Ancient)", Properties.pStrLanguage0)
+        Assert.Equal("Latin ", main.rbLanguage0.Text)
+        Properties.pStrLanguage0 = before
+        main.setLanguage(0, before)
+    End Sub
+
+    <Fact>
     Public Sub SettingsFileKeepsOptionsForTheNextStart()
         Dim settingsData As New AppData
         Properties.pBoolSetfocusOnTextboxOnMouseover = True
