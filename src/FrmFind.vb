@@ -45,10 +45,10 @@ Partial Public Class FrmFind
                 If EndPoint = 0 Then EndPoint = FrmMain.RTBMain.TextLength
                 pass += 1
             Else
-                ' Reverse passes search from 0 up to before the previous match. Example: a match
-                ' at 20 with "abc" gives an end of 17. A result below 0 makes the guard in
-                ' btnFind_Click skip the search.
-                EndPoint = indexToText - searchText.Length()
+                ' Reverse passes search from 0 up to the start of the previous match. Example: a
+                ' match at 20 gives an end of 20. A match at 0 gives an empty range, which is told
+                ' as not found.
+                EndPoint = indexToText
                 FrmMain.RTBMain.SelectionStart() = EndPoint
             End If
         End If
@@ -58,8 +58,8 @@ Partial Public Class FrmFind
         Try
 
 
-            ' Blocks keyboard and mouse for the whole desktop, so every exit from this handler
-            ' must call BlockInput(False).
+            ' Blocks keyboard and mouse for the whole desktop, so every exit from this handler,
+            ' and the message box, must have BlockInput(False) first.
             BlockInput(True)
             Cursor.Current = Cursors.WaitCursor
 
@@ -71,7 +71,7 @@ Partial Public Class FrmFind
             If (EndPoint >= 0) And (startPoint >= 0) Then
                 ' RichTextBox.Find throws on bounds beyond the text. That can happen if the text
                 ' shrank since the last match, so such bounds count as not found.
-                If (EndPoint <= fileLen) And (startPoint <= fileLen) Then indexToText = FrmMain.RTBMain.Find(searchText, startPoint, EndPoint, FrmColor.getFindMode) Else indexToText = -1
+                If (EndPoint <= fileLen) And (startPoint <= fileLen) Then indexToText = FrmMain.RTBMain.Find(searchText, startPoint, EndPoint, FrmColor.getFindMode Or If(chReverse.Checked, RichTextBoxFinds.Reverse, RichTextBoxFinds.None)) Else indexToText = -1
                 If indexToText > -1 Then
                     FrmMain.RTBMain.SelectionStart() = indexToText
                     FrmMain.RTBMain.SelectionLength() = searchText.Length()
@@ -79,6 +79,7 @@ Partial Public Class FrmFind
                 Else
                     FrmMain.RTBMain.SelectionLength() = 0
                     FrmMain.RTBMain.SelectionStart() = startPoint
+                    BlockInput(False)
                     Me.Hide()
                     Dim title As String = "Search item not found"
                     MsgBox(title, MsgBoxStyle.OkOnly, title)
@@ -151,7 +152,7 @@ Partial Public Class FrmFind
                     FrmMain.ToolStripMenuItemUndo.Enabled = True
                     rtfFind.Undo()
                     Exit Select
-                Else
+                ElseIf Properties.pBoolControlKeyDown Then
                     FrmMain.ToolStripMenuItemUndo.Enabled = False
                 End If
             Case Is = Keys.M
@@ -189,20 +190,21 @@ Partial Public Class FrmFind
                 Case 0
                     FrmMain.rbLanguage1.Checked = True
                     ' Keeps the name up to the space before " (". InStr("Latin (Ancient)", " (")
-                    ' is 6, so the label reads "Latin ". A name without " (" gives an empty label.
-                    FrmMain.rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " ("))
+                    ' is 6, so the label reads "Latin ". A name without " (", such as "French",
+                    ' finds the " (" added at its end and reads "French ".
+                    FrmMain.rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1 & " (", " ("))
                     FrmMain.setLanguage(1, Properties.pStrLanguage1)
                     Properties.pStrCurrentLanguage = Properties.pStrLanguage1
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
                 Case 1
                     FrmMain.rbLanguage2.Checked = True
-                    FrmMain.rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " ("))
+                    FrmMain.rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2 & " (", " ("))
                     FrmMain.setLanguage(2, Properties.pStrLanguage2)
                     Properties.pStrCurrentLanguage = Properties.pStrLanguage2
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
                 Case 2
                     FrmMain.rbLanguage0.Checked = True
-                    FrmMain.rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " ("))
+                    FrmMain.rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0 & " (", " ("))
                     FrmMain.setLanguage(0, Properties.pStrLanguage0)
                     Properties.pStrCurrentLanguage = Properties.pStrLanguage0
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
@@ -222,19 +224,19 @@ Partial Public Class FrmFind
             Select Case count
                 Case 0
                     FrmMain.rbLanguage2.Checked = True
-                    FrmMain.rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2, " ("))
+                    FrmMain.rbLanguage2.Text = LSet(Properties.pStrLanguage2, InStr(Properties.pStrLanguage2 & " (", " ("))
                     FrmMain.setLanguage(2, Properties.pStrLanguage2)
                     Properties.pStrCurrentLanguage = Properties.pStrLanguage2
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
                 Case 1
                     FrmMain.rbLanguage0.Checked = True
-                    FrmMain.rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0, " ("))
+                    FrmMain.rbLanguage0.Text = LSet(Properties.pStrLanguage0, InStr(Properties.pStrLanguage0 & " (", " ("))
                     FrmMain.setLanguage(0, Properties.pStrLanguage0)
                     Properties.pStrCurrentLanguage = Properties.pStrLanguage0
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
                 Case 2
                     FrmMain.rbLanguage1.Checked = True
-                    FrmMain.rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1, " ("))
+                    FrmMain.rbLanguage1.Text = LSet(Properties.pStrLanguage1, InStr(Properties.pStrLanguage1 & " (", " ("))
                     FrmMain.setLanguage(1, Properties.pStrLanguage1)
                     Properties.pStrCurrentLanguage = Properties.pStrLanguage1
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()

@@ -509,6 +509,10 @@ Public Class FrmGetSearches
         ' Every key press pulls focus back to the list so that arrows and Delete reach
         ' ListBox1_KeyUp.
         ListBox1.Focus()
+        ' KeyPreview runs this before the list moves its selection, so these note an arrow that
+        ' starts on the first or the last item.
+        hotkeyUP = e.KeyCode = Keys.Up And ListBox1.SelectedIndex = 0
+        hotkeyDown = e.KeyCode = Keys.Down And ListBox1.SelectedIndex = ListBox1.Items.Count - 1
         If e.KeyCode = Keys.Escape Then
             Me.Visible = False
         End If
@@ -524,15 +528,13 @@ Public Class FrmGetSearches
             End If
 
             ' This runs on key release, after the list has already moved its selection for the
-            ' arrow key.
-            Dim y As Integer = ListBox1.SelectedIndex
-
+            ' arrow key, so the wrap rests on where the key started (FrmGetSearches_KeyDown).
             ' Up on the first item wraps to the last. Down on the last item wraps to the first.
-            If e.KeyCode = Keys.Up And y = 0 Then
+            If e.KeyCode = Keys.Up And hotkeyUP Then
                 ListBox1.SelectedIndex = ListBox1.Items.Count - 1
             End If
 
-            If ListBox1.SelectedIndex = (ListBox1.Items.Count - 1) And e.KeyCode = Keys.Down Then
+            If hotkeyDown And e.KeyCode = Keys.Down Then
                 ListBox1.SelectedIndex = 0
             End If
 

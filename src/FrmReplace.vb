@@ -87,7 +87,8 @@ Public Class FrmReplace
                     FrmMain.RTBMain.SelectionLength = 0
 
                     ' The dialog is TopMost, so it is hidden while the message box is up and shown
-                    ' again after it closes.
+                    ' again after it closes. Input is unblocked first so the box can be answered.
+                    BlockInput(False)
                     Me.Hide()
                     MsgBox("Search item not found", MsgBoxStyle.OkOnly, "Search item not found")
                     Me.Show()
@@ -100,8 +101,10 @@ Public Class FrmReplace
                 End If
             End If
             FrmMain.RTBMain.Focus()
+            BlockInput(False)
             Cursor.Current = Cursors.Default
         Catch ex As Exception
+            BlockInput(False)
             FIO.reportError("Error:" & ex.StackTrace & ". . . ." & vbCrLf & Err.Description & vbCrLf & " Exception:  " & ex.ToString)
         End Try
 
@@ -111,9 +114,10 @@ Public Class FrmReplace
         FrmMain.AddOwnedForm(Me)
 
         ' Replaces whatever is selected in the main text, which after Find is the match. With no
-        ' selection nothing changes.
+        ' selection nothing changes. The next Find resumes after the replacement.
         If FrmMain.RTBMain.SelectedText.Length <> 0 Then
             FrmMain.RTBMain.SelectedText = rtfReplace.Text
+            pIntCursorPosition = FrmMain.RTBMain.SelectionStart
         End If
         FrmMain.RTBMain.ScrollToCaret()
         FrmMain.RTBMain.Focus()
@@ -254,22 +258,22 @@ Public Class FrmReplace
                     FrmMain.rbLanguage1.Checked = True
                     ' InStr is 1-based, so the label keeps the name up to the space before "(".
                     ' "Latin (Ancient)" gives position 6 and the label "Latin ". A name without "
-                    ' (" gives 0 and a blank label.
-                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1, " ("))
+                    ' (", such as "French", finds the " (" added at its end: "French ".
+                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1 & " (", " ("))
                     FrmMain.setLanguage(1, pStrLanguage1)
                     pStrCurrentLanguage = pStrLanguage1
                     'Put focus back on the control that had focus prior to moving to this Other form.
                     FrmMain.ActiveTxtBoxList(pIntTxtBoxLastFocusedOn).Focus()
                 Case 1
                     FrmMain.rbLanguage2.Checked = True
-                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2, " ("))
+                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2 & " (", " ("))
                     FrmMain.setLanguage(2, pStrLanguage2)
                     pStrCurrentLanguage = pStrLanguage2
                     'Put focus back on the control that had focus prior to moving to this Other form.
                     FrmMain.ActiveTxtBoxList(pIntTxtBoxLastFocusedOn).Focus()
                 Case 2
                     FrmMain.rbLanguage0.Checked = True
-                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0, " ("))
+                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0 & " (", " ("))
                     FrmMain.setLanguage(0, pStrLanguage0)
                     pStrCurrentLanguage = pStrLanguage0
                     'Put focus back on the control that had focus prior to moving to this Other form.
@@ -291,21 +295,21 @@ Public Class FrmReplace
             Select Case i
                 Case 0
                     FrmMain.rbLanguage2.Checked = True
-                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2, " ("))
+                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2 & " (", " ("))
                     FrmMain.setLanguage(2, pStrLanguage2)
                     pStrCurrentLanguage = pStrLanguage2
                     'Put focus back on the control that had focus prior to moving to this Other form.
                     FrmMain.ActiveTxtBoxList(pIntTxtBoxLastFocusedOn).Focus()
                 Case 1
                     FrmMain.rbLanguage0.Checked = True
-                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0, " ("))
+                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0 & " (", " ("))
                     FrmMain.setLanguage(0, pStrLanguage0)
                     pStrCurrentLanguage = pStrLanguage0
                     'Put focus back on the control that had focus prior to moving to this Other form.
                     FrmMain.ActiveTxtBoxList(pIntTxtBoxLastFocusedOn).Focus()
                 Case 2
                     FrmMain.rbLanguage1.Checked = True
-                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1, " ("))
+                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1 & " (", " ("))
                     FrmMain.setLanguage(1, pStrLanguage1)
                     pStrCurrentLanguage = pStrLanguage1
                     'Put focus back on the control that had focus prior to moving to this Other form.

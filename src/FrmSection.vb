@@ -52,9 +52,9 @@ Public Class FrmSection
                     FrmMain.ToolStripMenuItemUndo.Enabled = True
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Undo()
 
-                Else
-                    ' This branch also runs for a plain W, or for Ctrl+W in any other language,
-                    ' and it disables the Undo menu item.
+                ElseIf Properties.pBoolControlKeyDown Then
+                    ' Ctrl+W in any other language disables the Undo menu item. A plain W leaves
+                    ' it as it is.
                     FrmMain.ToolStripMenuItemUndo.Enabled = False
                 End If
 
@@ -84,9 +84,9 @@ Public Class FrmSection
                 Case 0    ' The first radio button was checked, choose the second one.
                     FrmMain.rbLanguage1.Checked = True
                     ' The label keeps the text up to the space before " (". For "Latin (Ancient)",
-                    ' InStr gives 6 and LSet gives "Latin ". Without " (", InStr gives 0 and the
-                    ' label becomes empty.
-                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1, " (", CompareMethod.Binary))
+                    ' InStr gives 6 and LSet gives "Latin ". Without " (", as in "French", InStr
+                    ' finds the " (" added at the end and the label is "French ".
+                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1 & " (", " (", CompareMethod.Binary))
                     FrmMain.setLanguage(1, pStrLanguage1)
                     pStrCurrentLanguage = pStrLanguage1
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
@@ -94,7 +94,7 @@ Public Class FrmSection
 
                 Case 1
                     FrmMain.rbLanguage2.Checked = True
-                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2, " (", CompareMethod.Binary))
+                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2 & " (", " (", CompareMethod.Binary))
                     FrmMain.setLanguage(2, pStrLanguage2)
                     pStrCurrentLanguage = pStrLanguage2
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
@@ -102,7 +102,7 @@ Public Class FrmSection
 
                 Case 2   'Change to the first radio button.
                     FrmMain.rbLanguage0.Checked = True
-                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0, " (", CompareMethod.Binary))
+                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0 & " (", " (", CompareMethod.Binary))
                     FrmMain.setLanguage(0, pStrLanguage0)
                     pStrCurrentLanguage = pStrLanguage0
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
@@ -123,21 +123,21 @@ Public Class FrmSection
             Select Case i
                 Case 0    ' The first radio button was checked, choose the third one.
                     FrmMain.rbLanguage2.Checked = True
-                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2, " (", CompareMethod.Binary))
+                    FrmMain.rbLanguage2.Text = LSet(pStrLanguage2, InStr(pStrLanguage2 & " (", " (", CompareMethod.Binary))
                     FrmMain.setLanguage(2, pStrLanguage2)
                     pStrCurrentLanguage = pStrLanguage2
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
                     Exit Select
                 Case 1
                     FrmMain.rbLanguage0.Checked = True
-                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0, " (", CompareMethod.Binary))
+                    FrmMain.rbLanguage0.Text = LSet(pStrLanguage0, InStr(pStrLanguage0 & " (", " (", CompareMethod.Binary))
                     FrmMain.setLanguage(0, pStrLanguage0)
                     pStrCurrentLanguage = pStrLanguage0
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
                     Exit Select
                 Case 2   'Change to the second radio button.
                     FrmMain.rbLanguage1.Checked = True
-                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1, " (", CompareMethod.Binary))
+                    FrmMain.rbLanguage1.Text = LSet(pStrLanguage1, InStr(pStrLanguage1 & " (", " (", CompareMethod.Binary))
                     FrmMain.setLanguage(1, pStrLanguage1)
                     pStrCurrentLanguage = pStrLanguage1
                     FrmMain.ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).Focus()
@@ -234,6 +234,8 @@ Public Class FrmSection
         Me.Top = Properties.pIntFrmSectionYLocation
         Me.Width = Properties.pIntFrmSectionWidth
         Me.Height = Properties.pIntFrmSectionHeight
+        ' Applies them again with the range check, so a position off the screen is brought back.
+        FrmSec_Load(sender, e)
 
     End Sub
 

@@ -197,6 +197,40 @@ Public Class SearchTests
     End Sub
 
     ''' <summary>
+    ''' Importing a title that Searches.dat already holds: Yes takes the imported entry in place of
+    ''' the own one, No keeps the own one and leaves the imported one out; the other entries stay,
+    ''' each under its own title. Searches.dat is put back as it was.
+    ''' </summary>
+    <Theory>
+    <InlineData("Yes", "item0=Own|find0=a|item1=Shared|find0=new|item2=Imported|find0=c")>
+    <InlineData("No", "item0=Shared|find0=old|item1=Own|find0=a|item2=Imported|find0=c")>
+    Public Sub ImportAsksBeforeOverwritingATitleAndKeepsEachEntryWithItsTitle(ByVal answer As String, ByVal expected As String)
+        Dim dataPath As String = FrmMain.SearchesDatPath
+        Dim importPath As String = Path.Combine(Path.GetTempPath(), "SearchTestsImport.dat")
+        Dim saved() As Byte = If(File.Exists(dataPath), File.ReadAllBytes(dataPath), Nothing)
+        Dim FIO As New FileIO
+        FIO.createDirectoryIfItDoesNotExist(dataPath)
+        Dim main As FrmMain = shownMain("")
+        Try
+            For Each entry In {({dataPath, "Shared", "old", "Own", "a"}), ({importPath, "Shared", "new", "Imported", "c"})}
+                FIO.writeFile(entry(0), "itemTitle0=" & entry(1) & vbCrLf & "itemTitle1=" & entry(3) & vbCrLf & "Eº§" & vbCrLf &
+                              "item0=" & entry(1) & vbCrLf & "find0=" & entry(2) & vbCrLf & "Eº§" & vbCrLf &
+                              "item1=" & entry(3) & vbCrLf & "find0=" & entry(4) & vbCrLf & "Eº§" & vbCrLf, False)
+            Next
+            FileEditFormatTests.WhenADialogShows(Sub(dialog)
+                                                     FileEditFormatTests.WhenADialogShows(Sub(question) question.Controls.OfType(Of Button).First(Function(button) button.Text.Replace("&", "") = answer).PerformClick())
+                                                     dialog.Controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = importPath
+                                                     dialog.Controls.OfType(Of Button).First(Function(button) button.Text = "Open").PerformClick()
+                                                 End Sub)
+            main.ToolStripMenuItemImportSearches.PerformClick()
+            Dim lines() As String = FIO.readFile(dataPath, True).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+            Assert.Equal(expected.Split("|"c), lines.Where(Function(line) (line.StartsWith("item") AndAlso Not line.StartsWith("itemTitle")) OrElse line.StartsWith("find0")))
+        Finally
+            If saved Is Nothing Then File.Delete(dataPath) Else File.WriteAllBytes(dataPath, saved)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A second save after Get Searches was shown must still be listed there, and kept when it
     ''' closes and rewrites the file. Searches.dat is put back as it was.
     ''' </summary>
@@ -221,6 +255,119 @@ Public Class SearchTests
             Assert.Equal({"SearchTests B", "SearchTests A"}, FIO.GetListOfTitleEntries(FIO.readFile(dataPath, True)).Take(2))
         Finally
             If saved Is Nothing Then File.Delete(dataPath) Else File.WriteAllBytes(dataPath, saved)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An arrow key pressed and let go in the Get Searches list, as the window messages bring it:
+    ''' the form sees it first (KeyPreview), then the list, which moves its selection on key down.
+    ''' </summary>
+    Private Sub pressInList(ByVal frm As FrmGetSearches, ByVal key As Keys)
+        For Each keyMessage As Integer In {&H100, &H101}
+            Dim m As Message = Message.Create(frm.ListBox1.Handle, keyMessage, New IntPtr(key), IntPtr.Zero)
+            GetType(Control).GetMethod("WndProc", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(frm.ListBox1, {m})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub GetSearchesArrowsReachEveryItemAndWrapOnlyAtTheEnds()
+        Using frm As New FrmGetSearches
+            frm.Show()
+            frm.ListBox1.Items.Clear()
+            frm.ListBox1.Items.AddRange({"A", "B", "C"})
+            frm.ListBox1.SelectedIndex = 1
+            For Each keyAndIndex In {({Keys.Up, 0}), ({Keys.Up, 2}), ({Keys.Down, 0}), ({Keys.Down, 1}), ({Keys.Down, 2}), ({Keys.Down, 0})}
+                pressInList(frm, keyAndIndex(0))
+                Assert.Equal(keyAndIndex(1), frm.ListBox1.SelectedIndex)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceWindowFindsOnAfterAReplacementOfAnotherLength()
+        Dim main As FrmMain = shownMain("cat and cat")
+        Using frm As New FrmReplace
+            frm.Show(main)
+            frm.rtfFind.Text = "cat"
+            frm.rtfReplace.Text = "bobcat"
+            frm.btnFind.PerformClick()
+            frm.btnReplace.PerformClick()
+            Assert.Equal("bobcat and cat", main.RTBMain.Text)
+            frm.btnFind.PerformClick()
+            Assert.Equal({11, 3}, {main.RTBMain.SelectionStart, main.RTBMain.SelectionLength})
+            frm.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Reverse Find walks back from the caret match by match, tells when none is left and then
+    ''' starts again from the end.
+    ''' </summary>
+    <Fact>
+    Public Sub FindWindowReverseWalksBackThenTellsAndStartsAgainFromTheEnd()
+        Dim main As FrmMain = shownMain("abc xx abc")
+        main.RTBMain.Select(10, 0)
+        Using frm As New FrmFind
+            frm.Show(main)
+            frm.chReverse.Checked = True
+            frm.rtfFind.Text = "abc"
+            For Each expected As Integer In {7, 0}
+                frm.btnFind.PerformClick()
+                Assert.Equal({expected, 3}, {main.RTBMain.SelectionStart, main.RTBMain.SelectionLength})
+            Next
+            Dim told As String = ""
+            FileEditFormatTests.WhenADialogShows(Sub(dialog)
+                                                     told = dialog.Text
+                                                     dialog.Close()
+                                                 End Sub)
+            frm.btnFind.PerformClick()
+            Assert.Equal("Search item not found", told)
+            frm.btnFind.PerformClick()
+            Assert.Equal(7, main.RTBMain.SelectionStart)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AltDownInSectionWindowLabelsALanguageWithoutRegion()
+        Dim main As FrmMain = shownMain("")
+        Dim language1 As String = Properties.pStrLanguage1
+        Dim label1 As String = main.rbLanguage1.Text
+        main.rbLanguage0.PerformClick()
+        Properties.pStrLanguage1 = "French"
+        Try
+            ' setLanguage tells that a name without region is not supported.
+            FileEditFormatTests.WhenADialogShows(Sub(dialog) dialog.Close())
+            MainWindowTests.Raise(MyProject.Forms.FrmSection, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Alt))
+            MainWindowTests.Raise(MyProject.Forms.FrmSection, "OnKeyUp", New KeyEventArgs(Keys.Menu))
+            Assert.True(main.rbLanguage1.Checked)
+            Assert.Equal("French", main.rbLanguage1.Text.Trim())
+        Finally
+            Properties.pStrLanguage1 = language1
+            main.rbLanguage1.Text = label1
+            main.rbLanguage0.PerformClick()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A saved Section window position beyond the screen is brought back onto it when the window
+    ''' loads. The settings file is put back as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub SectionWindowLoadsOnScreenFromAnOffScreenSavedPosition()
+        Dim iniPath As String = FrmMain.Synolix_INI_Path
+        Dim saved() As Byte = If(File.Exists(iniPath), File.ReadAllBytes(iniPath), Nothing)
+        Dim savedX As Integer = Properties.pIntFrmSectionXLocation
+        Try
+            Properties.pIntFrmSectionXLocation = Screen.PrimaryScreen.Bounds.Width + 1000
+            Call New AppData().saveApplicationSettingsToINIFile()
+            Using frm As New FrmSection
+                MainWindowTests.Raise(frm, "OnLoad", EventArgs.Empty)
+                Assert.InRange(frm.Left, 0, Screen.PrimaryScreen.WorkingArea.Width - 60)
+            End Using
+        Finally
+            Properties.pIntFrmSectionXLocation = savedX
+            If saved Is Nothing Then File.Delete(iniPath) Else File.WriteAllBytes(iniPath, saved)
         End Try
     End Sub
 End Class
