@@ -283,9 +283,9 @@ Partial Public Class GetSpecialCharacters
                 retStr = "Ὤ" 'Greek capital omega with psili acute
             Case "Ὡ" 'Greek capital omega with dasia
                 retStr = "Ὥ" 'Greek capital omega with dasia acute
-            Case "ᾪ" 'Greek capital omega with psili varia prosgegrammeni
+            Case "Ὢ" 'Greek capital omega with psili varia
                 retStr = "Ὤ" 'Greek capital omega with psili acute 
-            Case "ᾫ" 'Greek capital omega with dasia varia prosgegrammeni
+            Case "Ὣ" 'Greek capital omega with dasia varia
                 retStr = "Ὥ" 'Greek capital omega with dasia acute
             Case "Ὼ" 'Greek capital omega with varia
                 retStr = "Ώ" 'Greek capital omega with acute
@@ -296,7 +296,7 @@ Partial Public Class GetSpecialCharacters
             Case "ᾪ" 'Greek capital omega with psili varia prosgegrammeni
                 retStr = "ᾬ" 'Greek capital omega with psili acute prosgegrammeni
             Case "ᾫ" 'Greek capital omega with dasia varia prosgegrammeni
-                retStr = "ᾫ" 'Greek capital omega with dasia varia prosgegrammeni
+                retStr = "ᾭ" 'Greek capital omega with dasia acute prosgegrammeni
             ' Everything not listed above reaches this branch. That includes consonants, Latin
             ' letters, punctuation, strings longer than one character, an empty string, and
             ' Nothing, which VB compares as equal to an empty string.

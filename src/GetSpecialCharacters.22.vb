@@ -37,6 +37,7 @@ Partial Public Class GetSpecialCharacters
             Case "ή" : changeGreekVowelToShort = "ε"
             Case "ὴ" : changeGreekVowelToShort = "ε"
             Case "ἡ" : changeGreekVowelToShort = "ε"
+            Case "ἠ" : changeGreekVowelToShort = "ε"
             Case "ῆ" : changeGreekVowelToShort = "ε"
             Case "ῃ" : changeGreekVowelToShort = "ε"
             Case "ῄ" : changeGreekVowelToShort = "ε"
@@ -46,7 +47,7 @@ Partial Public Class GetSpecialCharacters
             Case "Ὴ" : changeGreekVowelToShort = "Ε"
             Case "Ἡ" : changeGreekVowelToShort = "Ε"
             Case "ῌ" : changeGreekVowelToShort = "Ε"
-            Case "ῌ" : changeGreekVowelToShort = "Ε"
+            Case "Ἠ" : changeGreekVowelToShort = "Ε"
 
 
             Case "ι" : changeGreekVowelToShort = "ῐ"
@@ -54,7 +55,7 @@ Partial Public Class GetSpecialCharacters
             Case "ῑ" : changeGreekVowelToShort = "ῐ"
             Case "ῖ" : changeGreekVowelToShort = "ῐ"
             Case "ὶ" : changeGreekVowelToShort = "ῐ"
-            Case "ὶ" : changeGreekVowelToShort = "ῐ"
+            Case "ἱ" : changeGreekVowelToShort = "ῐ"
             Case "ί" : changeGreekVowelToShort = "ῐ"
             Case "ἰ" : changeGreekVowelToShort = "ῐ"
 
@@ -62,7 +63,7 @@ Partial Public Class GetSpecialCharacters
             Case "Ῐ" : changeGreekVowelToShort = "Ῐ"
             Case "Ῑ" : changeGreekVowelToShort = "Ῐ"
             Case "Ὶ" : changeGreekVowelToShort = "Ῐ"
-            Case "Ὶ" : changeGreekVowelToShort = "Ῐ"
+            Case "Ἱ" : changeGreekVowelToShort = "Ῐ"
             Case "Ί" : changeGreekVowelToShort = "Ῐ"
             Case "Ἰ" : changeGreekVowelToShort = "Ῐ"
 
