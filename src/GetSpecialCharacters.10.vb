@@ -205,7 +205,7 @@ Partial Public Class GetSpecialCharacters
             Case "Ç"
                 newText = "Ç"
             Case Else
-                showEnglishSpecialCharactersShortcutsBox()
+                showFrenchSpecialCharactersShortcutsBox()
         End Select
 
         Return newText

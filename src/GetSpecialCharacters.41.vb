@@ -32,8 +32,10 @@ Partial Public Class GetSpecialCharacters
             letterToModifySmallCaseString = "à"
         ElseIf smallCaseString = "â" Then
             letterToModifySmallCaseString = "à"
+        ElseIf smallCaseString = "ā" Then
+            letterToModifySmallCaseString = "à"
 
-        ElseIf smallCaseString = "А" Then
+        ElseIf smallCaseString = "A" Then
             ' Capital forms give a capital grave so the user's case is kept.
             letterToModifySmallCaseString = "À"
         ElseIf smallCaseString = "À" Then
@@ -61,7 +63,7 @@ Partial Public Class GetSpecialCharacters
         ElseIf smallCaseString = "Ā" Then
             letterToModifySmallCaseString = "À"
 
-        ElseIf smallCaseString = "е" Then
+        ElseIf smallCaseString = "e" Then
             letterToModifySmallCaseString = "è"
         ElseIf smallCaseString = "è" Then
             letterToModifySmallCaseString = "è"
@@ -81,7 +83,7 @@ Partial Public Class GetSpecialCharacters
         ElseIf smallCaseString = "ē" Then
             letterToModifySmallCaseString = "è"
 
-        ElseIf smallCaseString = "Е" Then
+        ElseIf smallCaseString = "E" Then
             letterToModifySmallCaseString = "È"
         ElseIf smallCaseString = "È" Then
             letterToModifySmallCaseString = "È"
@@ -131,7 +133,7 @@ Partial Public Class GetSpecialCharacters
             letterToModifySmallCaseString = "Ì"
 
 
-        ElseIf smallCaseString = "о" Then
+        ElseIf smallCaseString = "o" Then
             letterToModifySmallCaseString = "ò"
         ElseIf smallCaseString = "ò" Then
             letterToModifySmallCaseString = "ò"
@@ -148,7 +150,7 @@ Partial Public Class GetSpecialCharacters
         ElseIf smallCaseString = "ō" Then
             letterToModifySmallCaseString = "ò"
 
-        ElseIf smallCaseString = "О" Then
+        ElseIf smallCaseString = "O" Then
             letterToModifySmallCaseString = "Ò"
         ElseIf smallCaseString = "Ò" Then
             letterToModifySmallCaseString = "Ò"

@@ -207,6 +207,10 @@ Partial Public Class GetSpecialCharacters
             Case "Ū"
                 changeRussianVowelToAcute = "Ú"
 
+            ' Cyrillic vowels with no Latin look-alike take a combining acute, the usual Russian
+            ' stress mark, so "и" gives "и" followed by U+0301.
+            Case "и", "у", "ы", "э", "ю", "я", "И", "У", "Ы", "Э", "Ю", "Я"
+                changeRussianVowelToAcute = selectedLetterBehindCursor & ChrW(&H301)
             ' Any other letter only opens the shortcuts box. The function still returns, and the
             ' caller gets the unchanged input back.
             Case Else
