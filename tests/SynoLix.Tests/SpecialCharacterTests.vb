@@ -95,4 +95,22 @@ Public Class SpecialCharacterTests
         Assert.Equal("Ῥ", g.changeGreekVowelToRough("Ρ"))
         Assert.Equal("βʽ", g.changeGreekVowelToRough("β"))
     End Sub
+
+    <Fact>
+    Public Sub GreekAndRussianVowelTables()
+        Dim g As New GetSpecialCharacters
+        Assert.Equal("Ὴ", g.changeGreekVowelToGrave("Ὴ"))
+        Assert.Equal("ᾛ", g.changeGreekVowelToGrave("ᾙ"))
+        Assert.Equal("Ἢ", g.changeGreekVowelToGrave("Ἤ"))
+        Assert.Equal("Ἣ", g.changeGreekVowelToGrave("Ἥ"))
+        Assert.Equal("ᾬ", g.changeGreekVowelToAcute("ᾪ"))
+        Assert.Equal("ᾭ", g.changeGreekVowelToAcute("ᾫ"))
+        Assert.Equal("ὢ", g.changeGreekVowelToSmooth("ὼ"))
+        Assert.Equal("ῐ", g.changeGreekVowelToShort("ἱ"))
+        Assert.Equal("Ῐ", g.changeGreekVowelToShort("Ἱ"))
+        Assert.Equal("ε", g.changeGreekVowelToShort("ἠ"))
+        Assert.Equal("Ε", g.changeGreekVowelToShort("Ἠ"))
+        Assert.Equal("и" & ChrW(&H301), g.changeRussianVowelToAcute("и"))
+        Assert.Equal("è", g.changeRussianVowelToGrave("e"))
+    End Sub
 End Class
