@@ -169,37 +169,10 @@ Public Class SearchTests
     End Sub
 
     ''' <summary>
-    ''' File > Import Searches, answering its file dialog with an exported file, adds its entry to
-    ''' Searches.dat, each entry with one itemN=title line. Searches.dat is put back as it was.
-    ''' </summary>
-    <Fact>
-    Public Sub ImportAddsTheEntriesWithOneItemLineEach()
-        Dim dataPath As String = FrmMain.SearchesDatPath
-        Dim importPath As String = Path.Combine(Path.GetTempPath(), "SearchTestsImport.dat")
-        Dim saved() As Byte = If(File.Exists(dataPath), File.ReadAllBytes(dataPath), Nothing)
-        Dim FIO As New FileIO
-        FIO.createDirectoryIfItDoesNotExist(dataPath)
-        Dim main As FrmMain = shownMain("")
-        Try
-            For Each entry In {({dataPath, "SearchTests Own"}), ({importPath, "SearchTests Imported"})}
-                FIO.writeFile(entry(0), "itemTitle0=" & entry(1) & vbCrLf & "Eº§" & vbCrLf & "item0=" & entry(1) & vbCrLf & "find0=x" & vbCrLf & "Eº§" & vbCrLf, False)
-            Next
-            FileEditFormatTests.WhenADialogShows(Sub(dialog)
-                                                     dialog.Controls.OfType(Of ComboBox).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = importPath
-                                                     dialog.Controls.OfType(Of Button).First(Function(button) button.Text = "Open").PerformClick()
-                                                 End Sub)
-            main.ToolStripMenuItemImportSearches.PerformClick()
-            Dim lines() As String = FIO.readFile(dataPath, True).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
-            Assert.Equal({"item0=SearchTests Own", "item1=SearchTests Imported"}, lines.Where(Function(line) line.StartsWith("item") AndAlso Not line.StartsWith("itemTitle")))
-        Finally
-            If saved Is Nothing Then File.Delete(dataPath) Else File.WriteAllBytes(dataPath, saved)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Importing a title that Searches.dat already holds: Yes takes the imported entry in place of
-    ''' the own one, No keeps the own one and leaves the imported one out; the other entries stay,
-    ''' each under its own title. Searches.dat is put back as it was.
+    ''' File > Import Searches, answering its file dialog with an exported file that holds a title
+    ''' Searches.dat already has: Yes takes the imported entry in place of the own one, No keeps the
+    ''' own one and leaves the imported one out; the other entries stay, each under its own title
+    ''' and with one itemN=title line. Searches.dat is put back as it was.
     ''' </summary>
     <Theory>
     <InlineData("Yes", "item0=Own|find0=a|item1=Shared|find0=new|item2=Imported|find0=c")>
