@@ -200,7 +200,7 @@ Partial Public Class FrmMain
                 setLanguage(0, Properties.pStrLanguage0)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage0
         End Select
-        Properties.pBoolLanguageJustChanged = True  ' Detectected on FormMain_LostFocus()
+        Properties.pBoolLanguageJustChanged = True  ' Read by FrmMain_LostFocus()
     End Sub
 
 
@@ -233,7 +233,7 @@ Partial Public Class FrmMain
                 setLanguage(1, Properties.pStrLanguage1)
                 Properties.pStrCurrentLanguage = Properties.pStrLanguage1
         End Select
-        Properties.pBoolLanguageJustChanged = True  ' Detectected on FormMain_LostFocus()
+        Properties.pBoolLanguageJustChanged = True  ' Read by FrmMain_LostFocus()
     End Sub
 
 
@@ -242,7 +242,7 @@ Partial Public Class FrmMain
     ''' pStrCurrentLanguage makes Ctrl shortcuts do nothing here.
     ''' </summary>
     Public Sub handleControlKeyboardShortcuts(ByVal key As Keys)
-        ' not at all cumbersome case statement with International CtrlKey options for the current lanuage  (Also, EnableShortcuts = True. See Properties.pDictKeyboardMap)
+        ' One handler per language, each with the Ctrl shortcuts of that language.
 
         If Properties.pBoolControlKeyDown Then
             Select Case Properties.pStrCurrentLanguage
@@ -271,22 +271,20 @@ Partial Public Class FrmMain
 
     Private Sub handleEnglishKeyboardShortcuts(ByVal key As Keys)
         Select Case key
-            ' These numbers are Keys values, and the Portuguese handler names the ones it shares:
-            ' for example, 191 is OemQuestion and 188 is Oemcomma. The button a given key presses
-            ' differs from one language to another.
-            Case 220
+            ' The button a given key presses differs from one language to another.
+            Case Keys.OemPipe
                 btnSpChar0.PerformClick()
-            Case 191
+            Case Keys.OemQuestion
                 btnSpChar1.PerformClick()
-            Case 186
+            Case Keys.OemSemicolon
                 btnSpChar2.PerformClick()
-            Case 222
+            Case Keys.OemQuotes
                 btnSpChar3.PerformClick()
-            Case 189
+            Case Keys.OemMinus
                 btnSpChar4.PerformClick()
-            Case 187
+            Case Keys.Oemplus
                 btnSpChar5.PerformClick()
-            Case 188
+            Case Keys.Oemcomma
                 btnSpChar6.PerformClick()
         End Select
     End Sub
@@ -337,25 +335,25 @@ Partial Public Class FrmMain
 
     Private Sub handleGreekKeyboardShortcuts(ByVal key As Keys)
         Select Case key
-            Case 220
+            Case Keys.OemPipe
                 btnSpChar0.PerformClick()
-            Case 191
+            Case Keys.OemQuestion
                 btnSpChar1.PerformClick()
-            Case 186
+            Case Keys.OemSemicolon
                 ' Greek inserts this character directly instead of through a button. It is also
                 ' the only language that reaches btnSpChar7 and btnSpChar8.
                 ActiveTxtBoxList(Properties.pIntTxtBoxLastFocusedOn).SelectedText = "˙"
-            Case 221
+            Case Keys.OemCloseBrackets
                 btnSpChar5.PerformClick()
-            Case 222
+            Case Keys.OemQuotes
                 btnSpChar4.PerformClick()
-            Case 188
+            Case Keys.Oemcomma
                 btnSpChar2.PerformClick()
-            Case 190
+            Case Keys.OemPeriod
                 btnSpChar3.PerformClick()
-            Case 189
+            Case Keys.OemMinus
                 btnSpChar7.PerformClick()
-            Case 187
+            Case Keys.Oemplus
                 btnSpChar8.PerformClick()
         End Select
     End Sub
@@ -383,55 +381,55 @@ Partial Public Class FrmMain
     End Sub
     Private Sub handleLatinKeyboardShortcuts(ByVal key As Keys)
         Select Case key
-            Case 189
+            Case Keys.OemMinus
                 btnSpChar0.PerformClick()
-            Case 187
+            Case Keys.Oemplus
                 btnSpChar1.PerformClick()
-            Case 220
+            Case Keys.OemPipe
                 btnSpChar2.PerformClick()
-            Case 191
+            Case Keys.OemQuestion
                 btnSpChar3.PerformClick()
-            Case 186
+            Case Keys.OemSemicolon
                 btnSpChar4.PerformClick()
-            Case 222
+            Case Keys.OemQuotes
                 btnSpChar5.PerformClick()
-            Case 188
+            Case Keys.Oemcomma
                 btnSpChar6.PerformClick()
         End Select
     End Sub
     Private Sub handlePortugueseKeyboardShortcuts(ByVal key As Keys)
         Select Case key
-            Case 191 'Key is OemQuestion
+            Case Keys.OemQuestion
                 btnSpChar0.PerformClick()
-            Case 189 'Key is OemMinus
+            Case Keys.OemMinus
                 btnSpChar1.PerformClick()
-            Case 192 'Key is Oemtilde
+            Case Keys.Oemtilde
                 btnSpChar2.PerformClick()
-            Case 222 'Key is OemQuotes
+            Case Keys.OemQuotes
                 btnSpChar3.PerformClick()
-            Case 219 'Key is OemOpenBrackets
+            Case Keys.OemOpenBrackets
                 btnSpChar4.PerformClick()
-            Case 221 'Key is OemCloseBrackets
+            Case Keys.OemCloseBrackets
                 btnSpChar5.PerformClick()
-            Case 188 'Key is Oemcomma
+            Case Keys.Oemcomma
                 btnSpChar6.PerformClick()
         End Select
     End Sub
     Private Sub handleRussianKeyboardShortcuts(ByVal key As Keys)
         Select Case key
-            Case 220
+            Case Keys.OemPipe
                 btnSpChar0.PerformClick()
-            Case 191
+            Case Keys.OemQuestion
                 btnSpChar1.PerformClick()
-            Case 186
+            Case Keys.OemSemicolon
                 btnSpChar2.PerformClick()
-            Case 222
+            Case Keys.OemQuotes
                 btnSpChar3.PerformClick()
-            Case 188
+            Case Keys.Oemcomma
                 btnSpChar4.PerformClick()
-            Case 189
+            Case Keys.OemMinus
                 btnSpChar4.PerformClick()
-            Case 187
+            Case Keys.Oemplus
                 btnSpChar5.PerformClick()
         End Select
     End Sub
