@@ -3,11 +3,11 @@ Imports System.Drawing.Printing
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Dim a As Integer
-    Dim b As Integer
-    Dim d As Integer
-    Dim f As Integer
-    Dim h As Integer
+    Dim linesFilled As Integer
+    Dim pageStart As Integer
+    Dim charCount As Integer
+    Dim nextPageStart As Integer
+    Dim nextLine As Integer
 
 #Region "Formatting Font, Color and Style" 'start of Formatting Font, Color, and Style region
 
@@ -367,10 +367,10 @@ Partial Public Class FrmMain
 
 
     ''' <summary>
-    ''' Called once per page. The fields f, b, d, h and pageNumber carry the position from one call
-    ''' to the next: f is the zero-based offset where the next page starts, b is where the current
-    ''' page starts, d is the character count just measured, and h is the next line index in no-wrap
-    ''' mode.
+    ''' Called once per page. The fields nextPageStart, pageStart, charCount, nextLine and pageNumber
+    ''' carry the position from one call to the next: nextPageStart is the zero-based offset where
+    ''' the next page starts, pageStart is where the current page starts, charCount is the character
+    ''' count just measured, and nextLine is the next line index in no-wrap mode.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As System.Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
@@ -393,7 +393,7 @@ Partial Public Class FrmMain
                 ' Past the last requested page there is nothing left to print, so the offset and
                 ' page counter are reset for the next job.
                 e.HasMorePages = False
-                f = 0
+                nextPageStart = 0
                 pageNumber = 1
                 Exit Sub
             End If
@@ -460,21 +460,21 @@ Partial Public Class FrmMain
                 strFormat.Trimming = StringTrimming.EllipsisWord
                 ' Pages before FromPage are skipped, a page of lines each.
                 If pageNumber < FromPage Then
-                    h += (FromPage - pageNumber) * intLinesPerPage
+                    nextLine += (FromPage - pageNumber) * intLinesPerPage
                     pageNumber = FromPage
                 End If
-                Dim intI As Int32 = Math.Min(h + intLinesPerPage - 1, RTBMain.Lines.Length - 1)
-                For i As Int32 = h To intI
+                Dim intI As Int32 = Math.Min(nextLine + intLinesPerPage - 1, RTBMain.Lines.Length - 1)
+                For i As Int32 = nextLine To intI
                     ' Each line gets its own rectangle one font height tall, so a long line is
                     ' trimmed with an ellipsis and does not run into the next line.
-                    e.Graphics.DrawString(RTBMain.Lines(i), objFont, Brushes.Black, New RectangleF(intXMargin, intYMargin + objFont.Height * (i - h), intWidth, objFont.Height), strFormat)
+                    e.Graphics.DrawString(RTBMain.Lines(i), objFont, Brushes.Black, New RectangleF(intXMargin, intYMargin + objFont.Height * (i - nextLine), intWidth, objFont.Height), strFormat)
                 Next
                 ' Increment line and page numbers
-                h = h + intLinesPerPage
+                nextLine = nextLine + intLinesPerPage
                 pageNumber = pageNumber + 1
-                If h >= RTBMain.Lines.Length Or PrintDocument1.PrinterSettings.ToPage < pageNumber Then
+                If nextLine >= RTBMain.Lines.Length Or PrintDocument1.PrinterSettings.ToPage < pageNumber Then
                     e.HasMorePages = False
-                    h = 0
+                    nextLine = 0
                     pageNumber = 1
                     FromPage = 1
                 Else
@@ -484,37 +484,37 @@ Partial Public Class FrmMain
             ElseIf Properties.pBoolPrintPagesMode Then
                 'measure the number of chars to the end of this page
                 While pageNumber <= PrintDocument1.PrinterSettings.ToPage
-                    b = f
-                    d = 0
-                    a = 0
+                    pageStart = nextPageStart
+                    charCount = 0
+                    linesFilled = 0
                     strFormat = New StringFormat(StringFormatFlags.LineLimit)
-                    ' MeasureString returns in d the number of characters that fit in the page
-                    ' area and in a the number of lines filled. Mid is 1-based, so Mid(Text, f +
-                    ' 1) starts at zero-based offset f.
-                    e.Graphics.MeasureString(Mid(RTBMain.Text, f + 1), objFont, New SizeF(intWidth, intLines), strFormat, d, a)
+                    ' MeasureString returns in charCount the number of characters that fit in the
+                    ' page area and in linesFilled the number of lines filled. Mid is 1-based, so
+                    ' Mid(Text, nextPageStart + 1) starts at zero-based offset nextPageStart.
+                    e.Graphics.MeasureString(Mid(RTBMain.Text, nextPageStart + 1), objFont, New SizeF(intWidth, intLines), strFormat, charCount, linesFilled)
                     ' The break only needs adjusting when the measured end lies inside the text.
-                    If f + d < RTBMain.Text.Length Then
-                        ' If the page would end in the middle of a word, d is walked back to the
-                        ' last space or line feed and then moved one past it, so it stays on
-                        ' this page. With f = 0, d = 1000 and the last of them at 940, d becomes
-                        ' 941.
-                        If RTBMain.Text.Substring(f + d, 1) <> " " And RTBMain.Text.Substring(f + d, 1) <> vbLf Then
-                            Do Until d <= 0 OrElse RTBMain.Text.Substring(f + d, 1) = " " OrElse RTBMain.Text.Substring(f + d, 1) = vbLf
-                                d -= 1
+                    If nextPageStart + charCount < RTBMain.Text.Length Then
+                        ' If the page would end in the middle of a word, charCount is walked back
+                        ' to the last space or line feed and then moved one past it, so it stays
+                        ' on this page. With nextPageStart = 0, charCount = 1000 and the last of
+                        ' them at 940, charCount becomes 941.
+                        If RTBMain.Text.Substring(nextPageStart + charCount, 1) <> " " And RTBMain.Text.Substring(nextPageStart + charCount, 1) <> vbLf Then
+                            Do Until charCount <= 0 OrElse RTBMain.Text.Substring(nextPageStart + charCount, 1) = " " OrElse RTBMain.Text.Substring(nextPageStart + charCount, 1) = vbLf
+                                charCount -= 1
                             Loop
-                            d += +1
+                            charCount += 1
                         End If
                     End If
-                    f += +d
+                    nextPageStart += charCount
 
                     ' Pages before FromPage are measured but not printed. With FromPage = 3, the
-                    ' first pass moves f past page 1, the second sets b to the start of page 2 and
-                    ' moves f past it, and the third leaves b..f covering page 3 and leaves the
-                    ' loop.
+                    ' first pass moves nextPageStart past page 1, the second sets pageStart to the
+                    ' start of page 2 and moves nextPageStart past it, and the third leaves
+                    ' pageStart..nextPageStart covering page 3 and leaves the loop.
                     If pageNumber < FromPage Then
-                        If pageNumber > PrintDocument1.PrinterSettings.ToPage Or f > RTBMain.Text.Length Then
+                        If pageNumber > PrintDocument1.PrinterSettings.ToPage Or nextPageStart > RTBMain.Text.Length Then
                             e.HasMorePages = False
-                            f = 0
+                            nextPageStart = 0
                             pageNumber = 1
                             Exit Sub
                         Else
@@ -526,32 +526,33 @@ Partial Public Class FrmMain
                 End While
                 ' newer measure method to find number of characters per page
             Else
-                b = f
-                d = 0
-                a = 0
-                e.Graphics.MeasureString(Mid(RTBMain.Text, f + 1), objFont, New SizeF(intWidth, intLines), strFormat, d, a)
-                intEndChar = f + d
-                If f + d < RTBMain.Text.Length Then
-                    If RTBMain.Text.Substring(f + d, 1) <> " " And RTBMain.Text.Substring(f + d, 1) <> vbLf Then
-                        Do Until d <= 0 OrElse RTBMain.Text.Substring(f + d, 1) = " " OrElse RTBMain.Text.Substring(f + d, 1) = vbLf
-                            d -= 1
+                pageStart = nextPageStart
+                charCount = 0
+                linesFilled = 0
+                e.Graphics.MeasureString(Mid(RTBMain.Text, nextPageStart + 1), objFont, New SizeF(intWidth, intLines), strFormat, charCount, linesFilled)
+                intEndChar = nextPageStart + charCount
+                If nextPageStart + charCount < RTBMain.Text.Length Then
+                    If RTBMain.Text.Substring(nextPageStart + charCount, 1) <> " " And RTBMain.Text.Substring(nextPageStart + charCount, 1) <> vbLf Then
+                        Do Until charCount <= 0 OrElse RTBMain.Text.Substring(nextPageStart + charCount, 1) = " " OrElse RTBMain.Text.Substring(nextPageStart + charCount, 1) = vbLf
+                            charCount -= 1
                         Loop
-                        d += +1
+                        charCount += 1
                     End If
                 End If
-                f += +d
+                nextPageStart += charCount
             End If
 
             'Print next page
             If pageNumber = 1 Then
                 ' Page 1 always starts at character 0 and uses the measured count; the next page
-                ' starts where its printing ended. Later pages print the range b to f.
-                d = RTBMain.Print(0, d, e)
-                f = d
+                ' starts where its printing ended. Later pages print the range pageStart to
+                ' nextPageStart.
+                charCount = RTBMain.Print(0, charCount, e)
+                nextPageStart = charCount
             Else
-                f = RTBMain.Print(b, f, e)
-                If d = 0 Then
-                    d = 100
+                nextPageStart = RTBMain.Print(pageStart, nextPageStart, e)
+                If charCount = 0 Then
+                    charCount = 100
                 End If
             End If
             pageNumber = pageNumber + 1
@@ -560,10 +561,10 @@ Partial Public Class FrmMain
             FromPage = pageNumber
             ' The job ends when the text runs out or the next page is past ToPage. All counters
             ' are reset so that the next preview or print starts from the beginning of the text.
-            If f >= RTBMain.Text.Length Or PrintDocument1.PrinterSettings.ToPage < pageNumber Then
+            If nextPageStart >= RTBMain.Text.Length Or PrintDocument1.PrinterSettings.ToPage < pageNumber Then
                 e.HasMorePages = False
-                f = 0
-                d = 0
+                nextPageStart = 0
+                charCount = 0
                 pageNumber = 1
                 FromPage = 1
             Else
