@@ -30,7 +30,7 @@ Partial Public Class FrmMain
     Private Sub ToolStripMenuItemOpen_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemOpen.Click
         Try
             If Not textMayBeDiscarded() OrElse OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
-            ' As in PrintToFile, ".rtf" in any case is rich text and every other file plain text.
+            ' As in saveFileAs, ".rtf" in any case is rich text and every other file plain text.
             If System.IO.Path.GetExtension(OpenFileDialog1.FileName).ToUpper = ".RTF" Then
                 RTBMain.LoadFile(OpenFileDialog1.FileName, RichTextBoxStreamType.RichText)
             Else
@@ -46,13 +46,13 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' Saves to the open file the way PrintToFile does, or runs PrintToFile (Save As) when no file
+    ''' Saves to the open file the way saveFileAs does, or runs saveFileAs (Save As) when no file
     ''' is open, then tells that it was saved. A cancelled Save As leaves the path empty.
     ''' </summary>
     Private Sub ToolStripMenuItemSave_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemSave.Click
         Try
             If Properties.pStrCurrentFilePath = "" Then
-                PrintToFile()
+                saveFileAs()
             ElseIf System.IO.Path.GetExtension(Properties.pStrCurrentFilePath).ToUpper = ".RTF" Then
                 RTBMain.SaveFile(Properties.pStrCurrentFilePath, RichTextBoxStreamType.RichText)
             Else

@@ -164,19 +164,19 @@ Partial Public Class FrmMain
         RTBMain.SelectionIndent = 0
     End Sub
 
-    Private Sub PointsFiveToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemTenPoints.Click
+    Private Sub PointsTenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemTenPoints.Click
         RTBMain.SelectionIndent = 10
     End Sub
 
-    Private Sub PointsTenToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemTwentyPoints.Click
+    Private Sub PointsTwentyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemTwentyPoints.Click
         RTBMain.SelectionIndent = 20
     End Sub
 
-    Private Sub PointsFifteenToolStripMenuItem3_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemThirtyPoints.Click
+    Private Sub PointsThirtyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemThirtyPoints.Click
         RTBMain.SelectionIndent = 30
     End Sub
 
-    Private Sub PointsTwentyToolStripMenuItem4_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemFourtyPoints.Click
+    Private Sub PointsFortyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemFourtyPoints.Click
         RTBMain.SelectionIndent = 40
     End Sub
 
@@ -203,7 +203,7 @@ Partial Public Class FrmMain
     End Sub
 #End Region
 
-    Private Sub RichTextBoxPrintCtrl0_DoubleClick(sender As System.Object, e As System.EventArgs) Handles RTBMain.DoubleClick
+    Private Sub RTBMain_DoubleClick(sender As System.Object, e As System.EventArgs) Handles RTBMain.DoubleClick
         Dim lngMaxLen As Long = RTBMain.TextLength
         Dim tchar As String = ""
         Dim lngI As Int32 = RTBMain.SelectionStart
@@ -333,7 +333,6 @@ Partial Public Class FrmMain
         ' From 20 down, so that \highlight1 is not taken out of \highlight12 and leaves its 2.
         For i = 20 To 0 Step -1
             rtf_output = rtf_output.Replace(strHighlightCommand & CStr(i), "")
-            strHighlightCommand = "\highlight"
         Next
         ' Assigning Rtf reloads the whole control from the edited markup.
         RTBMain.Rtf = rtf_output
@@ -463,8 +462,8 @@ Partial Public Class FrmMain
                     nextLine += (FromPage - pageNumber) * intLinesPerPage
                     pageNumber = FromPage
                 End If
-                Dim intI As Int32 = Math.Min(nextLine + intLinesPerPage - 1, RTBMain.Lines.Length - 1)
-                For i As Int32 = nextLine To intI
+                Dim lastLine As Int32 = Math.Min(nextLine + intLinesPerPage - 1, RTBMain.Lines.Length - 1)
+                For i As Int32 = nextLine To lastLine
                     ' Each line gets its own rectangle one font height tall, so a long line is
                     ' trimmed with an ellipsis and does not run into the next line.
                     e.Graphics.DrawString(RTBMain.Lines(i), objFont, Brushes.Black, New RectangleF(intXMargin, intYMargin + objFont.Height * (i - nextLine), intWidth, objFont.Height), strFormat)
@@ -626,7 +625,7 @@ Partial Public Class FrmMain
         If (Properties.pBoolAlwaysUseWhiteBackgroundColorForPrinting) Then
             RTBMain.BackColor = Color.White
         End If
-        'step 2 colors won't white out against white
+        ' Colours show only against a white background.
         If (RTBMain.BackColor <> Color.White) Then
             strMsg = "Backcolor is not white.  " & vbNewLine _
                 & "Do you wish to proceed?"
@@ -635,7 +634,7 @@ Partial Public Class FrmMain
                 Return False
             End If
         End If
-        'step 3 language markers are still present.
+        ' Language markers still in the text.
         Dim FindPos As Int32
         Dim lngSearchTo As Int32 = RTBMain.TextLength
         ' Find returns -1 when no marker is present anywhere in the text.
@@ -653,10 +652,10 @@ Partial Public Class FrmMain
 
 #End Region
 
-    Private Sub PrintToFile() Handles ToolStripMenuItemSaveAs.Click
+    Private Sub saveFileAs() Handles ToolStripMenuItemSaveAs.Click
         Dim SaveFileDialog1 As New System.Windows.Forms.SaveFileDialog()
         'Config the save file dialog
-        Dim ExtentionSplit As String = ""
+        Dim extension As String = ""
         Try
             With SaveFileDialog1
                 .Title = "RTE - Save File"
@@ -667,11 +666,11 @@ Partial Public Class FrmMain
             End With
             'If Cancel is clicked then leave
             If SaveFileDialog1.FileName = "" Then Exit Sub
-            ExtentionSplit = System.IO.Path.GetExtension(SaveFileDialog1.FileName)
-            ExtentionSplit = ExtentionSplit.ToUpper
+            extension = System.IO.Path.GetExtension(SaveFileDialog1.FileName)
+            extension = extension.ToUpper
             ' The extension is upper-cased, so ".rtf" in any case saves as rich text. Every other
             ' extension, .utf included, is saved as plain text.
-            Select Case ExtentionSplit
+            Select Case extension
 
                 Case ".RTF"  ' Is Rich Text
                     'Same object - Save RTB to a file

@@ -322,7 +322,7 @@ Partial Public Class FrmMain
 #End Region     '  End Set Languages ......................................................................................................................
 
 
-#Region " Right Click on a language ID and select this one "
+#Region " Click on a language ID and select this one "
 
     ''' <summary>
     ''' Re-applies the name stored in slot 0. The click does not change the stored value.
@@ -391,7 +391,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-#End Region     '  End Right Click on a language ID and select this one ......................................................................................................................
+#End Region     '  End Click on a language ID and select this one ......................................................................................................................
 
 #Region " Handles "
 

@@ -84,8 +84,6 @@ Partial Public Class FrmMain
                 audioFormats += String.Format(" {0} ", fmt.EncodingFormat.ToString())
             Next
 
-            Dim voicInfo = info
-
             voiceInfoText &= "Voice Information - " & vbCrLf
             voiceInfoText &= " Name:          " & info.Name & vbCrLf
             voiceInfoText &= " Culture:       " & info.Culture.ToString() & vbCrLf

@@ -29,13 +29,13 @@ Partial Public Class FrmMain
     '***
     Private count As Integer
     '***
-    Private checkPrint As Integer = 1 'debug
-    Private pageNumber As Integer = 1 'debug
+    Private checkPrint As Integer = 1
+    Private pageNumber As Integer = 1
     ''' <summary>
     ''' Page numbers here start at 1, not 0.
     ''' </summary>
     Private FromPage As Integer = 1
-    Private printPassOne As Boolean = True 'debug----indicates whether a print pass is the first pass. On the first pass through the select text print subroutine, it prints from here to end of first page----
+    Private printPassOne As Boolean = True 'indicates whether a print pass is the first pass. On the first pass through the select text print subroutine, it prints from here to end of first page
     Private searchStart As Integer 'stores cursor position where user entered cursor by clicking into textbox. search starts from this point
     Dim cursorPositionChanged As Boolean = False
     ''' <summary>
