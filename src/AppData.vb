@@ -1,4 +1,3 @@
-Imports System.Xml.Serialization
 
 ''' <summary>
 ''' Converts the shared p* settings to and from the key=value text file. The file is read from

@@ -1,6 +1,3 @@
-Imports System.Diagnostics
-Imports System.String
-Imports System.IO
 Public Class FrmAppInfo
 
     Private Sub FrmAppInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -1,9 +1,5 @@
-Imports System.ComponentModel
 Imports System.Globalization
 Imports System.IO
-Imports System.Runtime.InteropServices
-Imports System.Security.Permissions
-Imports System.Security.Principal
 
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form

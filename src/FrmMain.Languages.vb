@@ -1,9 +1,3 @@
-Imports System
-Imports SynoLix.Properties
-Imports System.Windows.Forms
-Imports System.Collections.Generic
-Imports System.Diagnostics
-
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,10 +1,4 @@
-Imports System.IO
-Imports System.Windows.Forms.RichTextBoxStreamType
-Imports System.Drawing.Printing
-Imports System.Runtime.InteropServices
-Imports System.Windows.Forms.AutoCompleteSource
 Imports System.Speech.Synthesis
-Imports System.Threading
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmMain
