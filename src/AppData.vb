@@ -23,8 +23,7 @@ Public Class AppData
         Dim keyStr As String
         keyStr = "Eº§" & vbCrLf
         Try
-            Dim buildDateTime As String = System.DateTime.Today.ToShortDateString & "  " & System.DateTime.Now.ToLongTimeString & vbCrLf
-            pStrBuildDateTime = buildDateTime
+            pStrBuildDateTime = System.DateTime.Today.ToShortDateString & "  " & System.DateTime.Now.ToLongTimeString & vbCrLf
             Dim buildDateTimeString As String = "BuildDateTime=2/11/2013  5:38:32 PM"
             ' The fixed stamp string replaces the computed time, so every save writes the same
             ' BuildDateTime line.
@@ -75,7 +74,7 @@ Public Class AppData
         Dim equalPosition As Integer
         Dim X As String = ""
         Dim Y As String = ""
-        Dim gFns As ColorFns
+        Dim clrFns As ColorFns
         Dim FIO As FileIO = New FileIO
         Try
             tmpStrData = FIO.readFile(iniFilePath, True)
@@ -122,8 +121,8 @@ Public Class AppData
                                 If Y.Length > 0 Then pStrSetUserAgreed = Y Else pStrSetUserAgreed = ""
                             Case "FrmMainRTBBackColor"
                                 If Y.Length > 0 Then
-                                    gFns = New ColorFns
-                                    pColor_BackColor = gFns.interpretColorString(Y, -1)
+                                    clrFns = New ColorFns
+                                    pColor_BackColor = clrFns.interpretColorString(Y, -1)
                                 Else
                                     pColor_BackColor = Color.LightGray
                                 End If
@@ -179,7 +178,7 @@ Public Class AppData
     ''' is reported and the property is left unchanged.
     ''' </summary>
     Public Sub saveAppSettingsToPropertiesOnly(ByVal attributeName As String, ByVal attributeValue As String)
-        Dim gFns As ColorFns
+        Dim clrFns As ColorFns
         Try
             Select Case attributeName
                 Case "FrmOptionsOpenFromLastLocation"
@@ -204,9 +203,9 @@ Public Class AppData
                     If attributeValue.Length > 0 Then pStrSetUserAgreed = attributeValue Else pStrSetUserAgreed = ""
                 Case "FrmMainRTBBackColor"
                     If attributeValue.Length > 0 Then
-                        gFns = New ColorFns
+                        clrFns = New ColorFns
                         ' Parsed the same way as in the loader.
-                        pColor_BackColor = gFns.interpretColorString(attributeValue, -1)
+                        pColor_BackColor = clrFns.interpretColorString(attributeValue, -1)
                     Else
                         pColor_BackColor = Color.LightGray
                     End If

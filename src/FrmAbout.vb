@@ -5,9 +5,9 @@ Public Class FrmAbout
 
     Private Sub LinkLabel1_Click(sender As Object, e As EventArgs) Handles LinkLabel1.Click
         Try
-            Dim km As New WebBrowser
+            Dim browser As New WebBrowser
             Dim strUrl As String = "http://www.synolix.example"
-            km.Navigate(strUrl)
+            browser.Navigate(strUrl)
             ' Opens the URL in the default browser; a failure falls to the Catch below.
             ' Mono's Process.Start of an address never reaches xdg-open, so on Unix xdg-open is named.
             If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", strUrl) Else System.Diagnostics.Process.Start(strUrl)

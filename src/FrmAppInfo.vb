@@ -2,7 +2,6 @@ Public Class FrmAppInfo
 
     Private Sub FrmAppInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim fio As New FileIO
-        Dim iList As New List(Of String)
         Dim languages As New List(Of String)
         Dim languagestext = ""
 
@@ -37,7 +36,6 @@ Public Class FrmAppInfo
 
         Catch ex As Exception
             fio.reportError("Error:" + ex.StackTrace + ". . . ." & vbCrLf + Err.Description + vbCrLf & " Exception:  " + ex.ToString)
-        Finally
         End Try
     End Sub
 

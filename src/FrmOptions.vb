@@ -7,7 +7,6 @@ Public Class FrmOptions
     Dim genFns As New GeneralFns
     Dim pptys As New DFK
     Dim savedSearchesPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Synolix\Searches.dat"
-    Dim xml As New AppFileHistory
     Dim FIO As FileIO
 
     Private Sub FrmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -87,14 +86,13 @@ Public Class FrmOptions
                 ' Reformat the name of the language in the combobox of this form
                 '   Example:  "Hebrew (Israel)" becomes "Hebrew)".
                 Dim strA As String = cmbLanguage0.SelectedItem.ToString
-                If (InStr(strA, " ") > 0 And InStr(strA, " ") > 0) Then
+                If InStr(strA, " ") > 0 Then
                     ' InStr is 1-based: for "Hebrew (Israel)" the space is at 7, so LSet keeps 6
                     ' characters, "Hebrew".
                     cmbLanguage0.Text = LSet(strA, InStr(strA, " ") - 1) & ")"
 
                     ' Reformat the name of the language in the radio button label
                     '   Example:  "Hebrew (Israel)" becomes "Hebrew ".
-                    Dim strB As String = LSet(strA, InStr(strA, " "))
                     ' The length is InStr itself, so the space is kept: 7 characters, "Hebrew ".
                     FrmMain.rbLanguage0.Text = LSet(strA, InStr(strA, " "))
                 End If
@@ -119,9 +117,8 @@ Public Class FrmOptions
             Properties.pStrCurrentLanguage = cmbLanguage1.SelectedItem.ToString
             FrmMain.rbLanguage1.Checked = True
             strA = cmbLanguage1.SelectedItem.ToString
-            If (InStr(strA, " ") > 0 And InStr(strA, " ") > 0) Then
+            If InStr(strA, " ") > 0 Then
                 cmbLanguage1.Text = LSet(strA, InStr(strA, " ") - 1) & ")"
-                Dim strB As String = LSet(strA, InStr(strA, " "))
                 FrmMain.rbLanguage1.Text = LSet(strA, InStr(strA, " "))
             End If
             Me.Focus()
@@ -139,9 +136,8 @@ Public Class FrmOptions
             Properties.pStrCurrentLanguage = cmbLanguage2.SelectedItem.ToString
             FrmMain.rbLanguage2.Checked = True
             strA = cmbLanguage2.SelectedItem.ToString
-            If (InStr(strA, " ") > 0 And InStr(strA, " ") > 0) Then
+            If InStr(strA, " ") > 0 Then
                 cmbLanguage2.Text = LSet(strA, InStr(strA, " ") - 1) & ")"
-                Dim strB As String = LSet(strA, InStr(strA, " "))
                 FrmMain.rbLanguage2.Text = LSet(strA, InStr(strA, " "))
             End If
             Me.Focus()
@@ -183,7 +179,6 @@ Public Class FrmOptions
         Properties.pBoolAlwaysUseWhiteBackgroundColorForPrinting = Me.chkAlwaysUseWhiteBkgForPrint.Checked
         Properties.pBoolSetfocusOnTextboxOnMouseover = Me.chkSetFocusTextboxOnMouseOver.Checked
         Properties.pBoolFrmOptionsOptOutOfFutureChangeFontWarnings = Me.chkOptOutOfFontChangeWarnings.Checked
-        Properties.pBoolSupressWarningWhenLanguageNotInstalled = Me.chkSupressWarningWhenLanguageNotInstalled.Checked
         Properties.pBoolSupressWarningWhenLanguageNotInstalled = Me.chkSupressWarningWhenLanguageNotInstalled.Checked
 
         Dim settingsData As New AppData
