@@ -32,7 +32,7 @@ Public Class Properties
     Public Shared pIntColorReplaceModes As Integer = 10000000
     Public Shared pIntTextReplaceModes As Integer = 11000000
     ''' <summary>
-    ''' These properties store the last user choice of system setting as made by the user and saved to the registry.
+    ''' The main window's place and size. The ones saved for the next start are kept in My.Settings.
     ''' </summary>
     Public Shared pIntFrmMainXLocation As Integer = 90
     ''' <summary>
