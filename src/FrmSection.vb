@@ -26,7 +26,7 @@ Public Class FrmSection
     End Sub
 
 
-    Private Sub FrmSection_KeyDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmSection_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Check hot key.
         Dim i As Integer
         Dim radBtn() As RadioButton
@@ -148,7 +148,7 @@ Public Class FrmSection
 
     End Sub
 
-    Private Sub FrmSec_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub applySavedBoundsOnScreen(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Me.Left = pIntFrmSectionXLocation
             Me.Top = pIntFrmSectionYLocation
@@ -235,7 +235,7 @@ Public Class FrmSection
         Me.Width = Properties.pIntFrmSectionWidth
         Me.Height = Properties.pIntFrmSectionHeight
         ' Applies them again with the range check, so a position off the screen is brought back.
-        FrmSec_Load(sender, e)
+        applySavedBoundsOnScreen(sender, e)
 
     End Sub
 
