@@ -210,8 +210,7 @@ Public Class FrmReplace
             Case Keys.W
                 ' With French selected, Ctrl+W also undoes in the focused box.
                 If pStrCurrentLanguage = "French" And pBoolControlKeyDown Then
-                    Dim ctl As Control = New Control
-                    Dim tempRTBtxt As RichTextBox = New RichTextBox
+                    Dim ctl As Control
                     For Each ctl In Controls
                         If TypeOf (ctl) Is RichTextBox Then
                             If ctl.ContainsFocus Then
