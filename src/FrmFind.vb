@@ -104,7 +104,7 @@ Partial Public Class FrmFind
         Me.Visible = False : FrmMain.RichTextBox1.Focus()
     End Sub
 
-    Private Sub txtFind_Click(sender As Object, e As EventArgs)
+    Private Sub rtfFind_Click(sender As Object, e As EventArgs)
         Properties.pIntTxtBoxLastFocusedOn = 18
     End Sub
 
