@@ -6,12 +6,10 @@ Public Class FrmGetSearches
     Dim genFns As New GeneralFns()
     Dim clrFns As New ColorFns()
     Dim pptys As New DFK()
-    Dim colFns As New ColorFns()
     Dim SearchesDatPath As String = Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\Synolix\Searches.dat"
     Dim programDataDirectory As String = Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\Synolix"
     Dim hotkeyUP As Boolean = False
     Dim hotkeyDown As Boolean = False
-    Dim FileInputOutput As New FileIO()
     Private SearchTitlesQueue As New List(Of String)
     Dim s As New Search()
     Private FIO As New FileIO()
@@ -61,10 +59,9 @@ Public Class FrmGetSearches
         Try
 
 
-            Dim data As String = FileInputOutput.readFile(SearchesDatPath, True)
+            Dim data As String = FIO.readFile(SearchesDatPath, True)
             colorTokens.Clear()
             searchesInSet.Clear()
-            Dim s As New Search()
             colorTokens = s.tokenizeString(data, vbCrLf)
 
             Dim i As Integer = 0
@@ -101,7 +98,6 @@ Public Class FrmGetSearches
         Dim pos As Integer
         Dim leftstring As String = ""
         Dim rightstring As String = ""
-        Dim clrFns As New ColorFns
         Dim clr As Color = Color.White
         Dim y As Integer
         Try
@@ -369,7 +365,6 @@ Public Class FrmGetSearches
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
-        Dim s As New Search()
 
 
         Try
@@ -439,7 +434,6 @@ Public Class FrmGetSearches
         Dim ItemTitlesInVisibleList As List(Of String)
         Dim SearchNames As List(Of String)
         Dim QueueOfSearchItemTitlesInListbox As Queue(Of String)
-        Dim s As New Search()
 
         ItemsInVisibleList = New List(Of String)
         QueueOfSearchItemTitlesInListbox = New Queue(Of String)
@@ -448,7 +442,6 @@ Public Class FrmGetSearches
 
         Dim DatabaseFileName As String = "Synolix"
         Dim TableName As String = "Searches.dat"
-        Dim FIO As New FileIO()
 
         Try
 
