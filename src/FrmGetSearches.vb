@@ -10,7 +10,7 @@ Public Class FrmGetSearches
     Dim programDataDirectory As String = Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\Synolix"
     Dim hotkeyUP As Boolean = False
     Dim hotkeyDown As Boolean = False
-    Private SearchTitlesQueue As New List(Of String)
+    Private SearchTitles As New List(Of String)
     Dim s As New Search()
     Private FIO As New FileIO()
 
@@ -23,10 +23,10 @@ Public Class FrmGetSearches
         Try
             ListBox1.Items.Clear()
             genFns.createDirAndFileIfNotExists(SearchesDatPath, programDataDirectory)
-            SearchTitlesQueue.Clear()
+            SearchTitles.Clear()
             Dim data As String = FIO.readFile(FrmMain.SearchesDatPath, True)
-            SearchTitlesQueue = FIO.GetListOfTitleEntries(data)
-            For Each CurrentEntryToCheck In SearchTitlesQueue
+            SearchTitles = FIO.GetListOfTitleEntries(data)
+            For Each CurrentEntryToCheck In SearchTitles
                 ListBox1.Items.Add(CurrentEntryToCheck)
             Next
             ListBox1.Focus()
@@ -430,12 +430,12 @@ Public Class FrmGetSearches
         Dim keepers As Integer = 0
 
         i = 0
-        Dim ItemsInVisibleList As List(Of String)
+        Dim TitlesInFile As List(Of String)
         Dim ItemTitlesInVisibleList As List(Of String)
         Dim SearchNames As List(Of String)
         Dim QueueOfSearchItemTitlesInListbox As Queue(Of String)
 
-        ItemsInVisibleList = New List(Of String)
+        TitlesInFile = New List(Of String)
         QueueOfSearchItemTitlesInListbox = New Queue(Of String)
         ItemTitlesInVisibleList = New List(Of String)
         SearchNames = New List(Of String)
@@ -448,7 +448,7 @@ Public Class FrmGetSearches
             ' Titles still present in the file decide what is kept. A title that was deleted from
             ' the file is dropped even if it is still listed.
             Dim data As String = FIO.readFile(FrmMain.SearchesDatPath, True)
-            ItemsInVisibleList = FIO.GetListOfTitleEntries(data)
+            TitlesInFile = FIO.GetListOfTitleEntries(data)
 
             'create new data string based on items left in listbox after delete selection
             For Each itm In ListBox1.Items
@@ -459,7 +459,7 @@ Public Class FrmGetSearches
 
             'Get titles of original datString
             For Each s1 In QueueOfSearchItemTitlesInListbox
-                If ItemsInVisibleList.Contains(s1) Then
+                If TitlesInFile.Contains(s1) Then
                     ' The header lists itemTitleN=title in the list's order, numbered from 0 with
                     ' no gaps.
                     TempDbString = TempDbString & "itemTitle" & i & "=" & s1 & vbCrLf
@@ -471,10 +471,10 @@ Public Class FrmGetSearches
             TempDbString = TempDbString & "Eº§" & vbCrLf
 
             For Each nextItemTitle In QueueOfSearchItemTitlesInListbox
-                If ItemsInVisibleList.Contains(nextItemTitle) Then
+                If TitlesInFile.Contains(nextItemTitle) Then
                     ' The body is keyed by the title's position in the file, not in the list.
                     ' Duplicate titles map to the same position.
-                    keepers = ItemsInVisibleList.IndexOf(nextItemTitle)
+                    keepers = TitlesInFile.IndexOf(nextItemTitle)
                     ItemTitlesInVisibleList.Add("item" & keepers)
                 End If
             Next
