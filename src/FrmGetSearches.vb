@@ -18,7 +18,6 @@ Public Class FrmGetSearches
 
         Dim CurrentEntryToCheck As String
         Dim ExistingSearches As New List(Of String)
-        Dim AFH As New AppFileHistory()
         Dim index As Integer
         Try
             ListBox1.Items.Clear()
