@@ -135,8 +135,8 @@ Public Class Search
             End If
 
             strFieldName = "Color" & CStr(arrayPosition)
-            Dim filehistoryString As New AppFileHistory
-            filehistoryString.saveFileHistorySettingsToPropertiesOnly(strFieldName, strValue)
+            Dim fileHistory As New AppFileHistory
+            fileHistory.saveFileHistorySettingsToPropertiesOnly(strFieldName, strValue)
         Catch ex As Exception
             FIO.reportError("Error:" & ex.StackTrace & ". . . ." & vbCrLf &
                             Err.Description & vbCrLf &
