@@ -548,7 +548,6 @@ Public Class FrmGetSearches
     ''' and colour buttons turn black. Nothing in this class shows the replace boxes again.
     ''' </summary>
     Public Sub changeColorOfButtonsAndTextToBlack()
-        Dim rtnColor As Color
         ' Bound 7 gives eight slots, 0 to 7, one for each numbered row on FrmColor.
         Dim textboxArray(7) As RichTextBox
         Dim replacetextboxArray(7) As RichTextBox
