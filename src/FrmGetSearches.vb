@@ -6,13 +6,11 @@ Public Class FrmGetSearches
     Dim genFns As New GeneralFns()
     Dim clrFns As New ColorFns()
     Dim pptys As New DFK()
-    Dim colFns As New ColorFns()
     Dim SearchesDatPath As String = Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\Synolix\Searches.dat"
     Dim programDataDirectory As String = Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\Synolix"
     Dim hotkeyUP As Boolean = False
     Dim hotkeyDown As Boolean = False
-    Dim FileInputOutput As New FileIO()
-    Private SearchTitlesQueue As New List(Of String)
+    Private SearchTitles As New List(Of String)
     Dim s As New Search()
     Private FIO As New FileIO()
 
@@ -20,15 +18,14 @@ Public Class FrmGetSearches
 
         Dim CurrentEntryToCheck As String
         Dim ExistingSearches As New List(Of String)
-        Dim AFH As New AppFileHistory()
         Dim index As Integer
         Try
             ListBox1.Items.Clear()
             genFns.createDirAndFileIfNotExists(SearchesDatPath, programDataDirectory)
-            SearchTitlesQueue.Clear()
+            SearchTitles.Clear()
             Dim data As String = FIO.readFile(FrmMain.SearchesDatPath, True)
-            SearchTitlesQueue = FIO.GetListOfTitleEntries(data)
-            For Each CurrentEntryToCheck In SearchTitlesQueue
+            SearchTitles = FIO.GetListOfTitleEntries(data)
+            For Each CurrentEntryToCheck In SearchTitles
                 ListBox1.Items.Add(CurrentEntryToCheck)
             Next
             ListBox1.Focus()
@@ -61,10 +58,9 @@ Public Class FrmGetSearches
         Try
 
 
-            Dim data As String = FileInputOutput.readFile(SearchesDatPath, True)
+            Dim data As String = FIO.readFile(SearchesDatPath, True)
             colorTokens.Clear()
             searchesInSet.Clear()
-            Dim s As New Search()
             colorTokens = s.tokenizeString(data, vbCrLf)
 
             Dim i As Integer = 0
@@ -101,7 +97,6 @@ Public Class FrmGetSearches
         Dim pos As Integer
         Dim leftstring As String = ""
         Dim rightstring As String = ""
-        Dim clrFns As New ColorFns
         Dim clr As Color = Color.White
         Dim y As Integer
         Try
@@ -369,7 +364,6 @@ Public Class FrmGetSearches
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
-        Dim s As New Search()
 
 
         Try
@@ -435,27 +429,25 @@ Public Class FrmGetSearches
         Dim keepers As Integer = 0
 
         i = 0
-        Dim ItemsInVisibleList As List(Of String)
+        Dim TitlesInFile As List(Of String)
         Dim ItemTitlesInVisibleList As List(Of String)
         Dim SearchNames As List(Of String)
         Dim QueueOfSearchItemTitlesInListbox As Queue(Of String)
-        Dim s As New Search()
 
-        ItemsInVisibleList = New List(Of String)
+        TitlesInFile = New List(Of String)
         QueueOfSearchItemTitlesInListbox = New Queue(Of String)
         ItemTitlesInVisibleList = New List(Of String)
         SearchNames = New List(Of String)
 
         Dim DatabaseFileName As String = "Synolix"
         Dim TableName As String = "Searches.dat"
-        Dim FIO As New FileIO()
 
         Try
 
             ' Titles still present in the file decide what is kept. A title that was deleted from
             ' the file is dropped even if it is still listed.
             Dim data As String = FIO.readFile(FrmMain.SearchesDatPath, True)
-            ItemsInVisibleList = FIO.GetListOfTitleEntries(data)
+            TitlesInFile = FIO.GetListOfTitleEntries(data)
 
             'create new data string based on items left in listbox after delete selection
             For Each itm In ListBox1.Items
@@ -466,7 +458,7 @@ Public Class FrmGetSearches
 
             'Get titles of original datString
             For Each s1 In QueueOfSearchItemTitlesInListbox
-                If ItemsInVisibleList.Contains(s1) Then
+                If TitlesInFile.Contains(s1) Then
                     ' The header lists itemTitleN=title in the list's order, numbered from 0 with
                     ' no gaps.
                     TempDbString = TempDbString & "itemTitle" & i & "=" & s1 & vbCrLf
@@ -478,10 +470,10 @@ Public Class FrmGetSearches
             TempDbString = TempDbString & "Eº§" & vbCrLf
 
             For Each nextItemTitle In QueueOfSearchItemTitlesInListbox
-                If ItemsInVisibleList.Contains(nextItemTitle) Then
+                If TitlesInFile.Contains(nextItemTitle) Then
                     ' The body is keyed by the title's position in the file, not in the list.
                     ' Duplicate titles map to the same position.
-                    keepers = ItemsInVisibleList.IndexOf(nextItemTitle)
+                    keepers = TitlesInFile.IndexOf(nextItemTitle)
                     ItemTitlesInVisibleList.Add("item" & keepers)
                 End If
             Next
@@ -556,7 +548,6 @@ Public Class FrmGetSearches
     ''' and colour buttons turn black. Nothing in this class shows the replace boxes again.
     ''' </summary>
     Public Sub changeColorOfButtonsAndTextToBlack()
-        Dim rtnColor As Color
         ' Bound 7 gives eight slots, 0 to 7, one for each numbered row on FrmColor.
         Dim textboxArray(7) As RichTextBox
         Dim replacetextboxArray(7) As RichTextBox
