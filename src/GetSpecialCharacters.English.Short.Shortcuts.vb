@@ -1,7 +1,3 @@
-Option Strict On
-Imports System
-
-
 Partial Public Class GetSpecialCharacters
 
 #Region " change each letter based on what the letter behind cursor is at that moment macros "

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>

@@ -1,6 +1,3 @@
-Option Strict On
-Imports System.Speech
-Imports System.Speech.Synthesis
 Partial Public Class GetSpecialCharacters
     '*****SPECIAL CHARACTERS CONVERSION CODE*****
 #Region "special characters"

@@ -1,5 +1,3 @@
-Imports System
-Imports System.Windows.Forms
 Partial Public Class GetSpecialCharacters
     ''' <summary>
     ''' Returns the form of one Greek vowel with the acute accent in place of any grave, circumflex,

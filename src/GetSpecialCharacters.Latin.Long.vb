@@ -1,6 +1,3 @@
-Option Strict Off
-Option Explicit On
-
 Partial Public Class GetSpecialCharacters
     ''' <summary>
     ''' Returns the long-marked form of a single vowel, or the input unchanged after showing the

@@ -1,9 +1,3 @@
-Option Strict Off
-
-
-Imports System
-Imports System.Windows.Forms
-
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>

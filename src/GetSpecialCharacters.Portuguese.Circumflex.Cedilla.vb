@@ -1,4 +1,3 @@
-Option Strict On
 Partial Public Class GetSpecialCharacters
 
 #Region "Portuguese"

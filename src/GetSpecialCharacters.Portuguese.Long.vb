@@ -1,5 +1,3 @@
-Imports System.Speech.Synthesis
-
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>

@@ -1,7 +1,3 @@
-Imports System.Runtime.InteropServices 'Enables use of the [dllimport] attribute.
-Imports System.Speech.Synthesis 'Enables text-to-speech.
-Imports System.Text 'Provides access to Encoding.Unicode.
-
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>

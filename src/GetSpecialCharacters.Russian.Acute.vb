@@ -1,6 +1,3 @@
-Option Explicit On
-
-
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>

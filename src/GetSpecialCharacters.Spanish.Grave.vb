@@ -1,12 +1,3 @@
-Imports System.Windows
-Imports Microsoft.Win32
-Imports System
-Imports System.Speech
-Imports System.Speech.Synthesis
-Imports System.Resources
-Imports System.Windows.Automation
-Imports System.Windows.Automation.Text
-Imports System.Security.Principal
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>

@@ -1,6 +1,3 @@
-Imports System.Security.Permissions
-Imports System.Speech
-
 Public Class GetSpecialCharacters
     ''' <summary>
     ''' Replaces a single vowel with its circumflex form and keeps its case, so "ä" becomes "â" and
