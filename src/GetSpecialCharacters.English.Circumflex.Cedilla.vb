@@ -66,7 +66,7 @@ Partial Public Class GetSpecialCharacters
     End Function
 
 
-    Public Function changeEnglishVowelToCedilla(ByVal selectedLetterBehindCursor As String) As String
+    Public Function changeEnglishLetterToCedilla(ByVal selectedLetterBehindCursor As String) As String
         'This function changes the english letter c to c with a cedilla
         Dim changedSpecialCharacter As String = selectedLetterBehindCursor
 

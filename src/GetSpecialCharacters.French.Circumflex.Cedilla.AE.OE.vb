@@ -190,7 +190,7 @@ Partial Public Class GetSpecialCharacters
     ''' </summary>
     ''' <param name="selectedLetterBehindCursor">the selected text behind the cursor</param>
     ''' <returns>the same letter with the specified diacritical mark</returns>
-    Public Function changeFrenchVowelToCedilla(ByVal selectedLetterBehindCursor As String) As String
+    Public Function changeFrenchLetterToCedilla(ByVal selectedLetterBehindCursor As String) As String
         ' As above, unmatched input is returned unchanged.
         Dim newText As String = selectedLetterBehindCursor
 

@@ -4,7 +4,7 @@ Partial Public Class GetSpecialCharacters
     ''' Returns the circumflex form of a Greek vowel, keeping any breathing mark and iota subscript.
     ''' Any other input, including an empty or multi-character string, comes back unchanged.
     ''' </summary>
-    Public Function changeGreekVowelToTrema(ByVal selectedLetterBehindCursor As String) As String
+    Public Function changeGreekVowelToCircumflex(ByVal selectedLetterBehindCursor As String) As String
 
         ' Defaulting to the input means every unmatched case returns it untouched, so only the
         ' help box marks the difference.

@@ -118,8 +118,8 @@ Partial Public Class GetSpecialCharacters
     ''' <summary>
     ''' Always appends the raised dot, whatever the input; an empty string gives "·" alone.
     ''' </summary>
-    Function insertGreekApostrophe(ByVal selectedLetterBehindCursor As String) As String
-        insertGreekApostrophe = selectedLetterBehindCursor & "·"
+    Function insertGreekRaisedDot(ByVal selectedLetterBehindCursor As String) As String
+        insertGreekRaisedDot = selectedLetterBehindCursor & "·"
     End Function
 
     ''' <summary>

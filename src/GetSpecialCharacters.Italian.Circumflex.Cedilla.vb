@@ -184,7 +184,7 @@ Partial Public Class GetSpecialCharacters
     ''' Handles only "c" and "C". The ç forms map to themselves, so a repeat press changes nothing.
     ''' Vowels and every other letter reach the shortcuts box.
     ''' </summary>
-    Function changeItalianVowelToCedilla(ByVal selectedLetterBehindCursor As String) As String
+    Function changeItalianLetterToCedilla(ByVal selectedLetterBehindCursor As String) As String
         Dim convertedLetter As String = selectedLetterBehindCursor
         Select Case selectedLetterBehindCursor
             Case "c"

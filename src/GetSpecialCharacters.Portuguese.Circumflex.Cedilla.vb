@@ -206,7 +206,7 @@ Partial Public Class GetSpecialCharacters
     ''' Only c and C get a cedilla here. Any vowel or other letter opens the shortcuts box and is
     ''' returned unchanged.
     ''' </summary>
-    Public Function changePortugueseVowelToCedilla(ByVal selectedLetterBehindCursor As String) As String
+    Public Function changePortugueseLetterToCedilla(ByVal selectedLetterBehindCursor As String) As String
 
         Dim character As String = selectedLetterBehindCursor
 

@@ -217,7 +217,7 @@ Partial Public Class GetSpecialCharacters
     ''' Only c and C have a cedilla form here. Every vowel goes to Case Else and shows the shortcut
     ''' message.
     ''' </summary>
-    Function changeRussianVowelToCedilla(selectedLetterBehindCursor As String) As String
+    Function changeRussianLetterToCedilla(selectedLetterBehindCursor As String) As String
         Dim tempString As String = selectedLetterBehindCursor
         Select Case selectedLetterBehindCursor
             Case "c"

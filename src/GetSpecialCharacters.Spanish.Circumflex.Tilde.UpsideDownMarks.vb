@@ -112,7 +112,7 @@ Partial Public Class GetSpecialCharacters
     ''' Only n and N are converted here, and ñ or Ñ stay as they are. Any vowel goes to the help box
     ''' and comes back unchanged.
     ''' </summary>
-    Public Function changeSpanishVowelToTrema(ByVal selectedLetterBehindCursor As String) As String
+    Public Function changeSpanishLetterToTilde(ByVal selectedLetterBehindCursor As String) As String
         Dim resultingStr As String = selectedLetterBehindCursor
         Select Case selectedLetterBehindCursor
             Case "n" : resultingStr = "ñ"

@@ -185,10 +185,10 @@ Public Class GetSpecialCharacters
         Return letter
     End Function
     ''' <summary>
-    ''' Only c and C are handled. Despite the name, a vowel passed here falls to the help box and is
+    ''' Only c and C are handled. A vowel passed here falls to the help box and is
     ''' returned as is.
     ''' </summary>
-    Public Function changeLatinVowelToCedilla(selectedLetterBehindCursor As String) As String
+    Public Function changeLatinLetterToCedilla(selectedLetterBehindCursor As String) As String
         ' A letter with no cedilla form is returned as passed.
         Dim letter As String = selectedLetterBehindCursor
         Select Case selectedLetterBehindCursor
