@@ -201,14 +201,9 @@ Partial Public Class GetSpecialCharacters
     ''' </summary>
     Public Function addGermanScharfs(ByVal selectedLetterBehindCursor As String) As String
         '2011-05-08
-        'Defaults to no change (if there is no other search method)
-        Dim changeTheVowelOrNot As String = selectedLetterBehindCursor
-
         ' For example, "s" becomes "sß". Empty or Nothing input gives just "ß", because VB
         ' concatenation treats Nothing as an empty string.
-        changeTheVowelOrNot = selectedLetterBehindCursor & "ß"
-
-        Return changeTheVowelOrNot
+        Return selectedLetterBehindCursor & "ß"
     End Function
 
 End Class

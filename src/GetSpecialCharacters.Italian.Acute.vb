@@ -10,16 +10,13 @@ Partial Public Class GetSpecialCharacters
     ''' e.g. "è" gives "é" and "Ö" gives "Ó". Any other input comes back unchanged.
     ''' </summary>
     Public Function changeItalianVowelToAcute(ByVal selectedLetterBehindCursor As String) As String
-        Dim switchStringCheckExpression As String
         ' Defaulting to the input means the Case Else path returns the argument as it was.
         Dim changedVowel As String = selectedLetterBehindCursor
-
-        switchStringCheckExpression = selectedLetterBehindCursor
 
         ' Each case matches the whole string, so a multi-character string never matches a vowel
         ' case. Under Option Compare Text the lowercase cases would also catch uppercase input,
         ' and case would be lost.
-        Select Case switchStringCheckExpression
+        Select Case selectedLetterBehindCursor
             Case "a"
                 changedVowel = "á"
             ' Vowels that already carry an acute map to themselves, so calling this again on its

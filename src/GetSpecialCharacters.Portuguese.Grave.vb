@@ -6,8 +6,6 @@ Partial Public Class GetSpecialCharacters
     ''' </summary>
     Function changePortugueseVowelToGrave(ByVal selectedLetterBehindCursor As String) As String
 
-        Dim returnLetter As String = selectedLetterBehindCursor
-
         ' Matching is exact and case-sensitive under the default Option Compare Binary. Under
         ' Option Compare Text, uppercase input would be caught by the lowercase cases listed
         ' first. Only whole single precomposed characters match, so an empty string, a longer
@@ -166,9 +164,7 @@ Partial Public Class GetSpecialCharacters
         End Select
 
         ' Holds either the mapped vowel or the untouched input from Case Else.
-        returnLetter = selectedLetterBehindCursor
-
-        Return returnLetter
+        Return selectedLetterBehindCursor
 
     End Function
 

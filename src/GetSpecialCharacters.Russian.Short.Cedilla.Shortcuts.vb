@@ -247,7 +247,7 @@ Partial Public Class GetSpecialCharacters
                "Type the vowel then Ctrl ; ---»  äëïöü" & vbCrLf & _
                "Type the vowel then Ctrl '  ---»  âêîôû" & vbCrLf & _
                "Type the vowel then Ctrl -   ---»  āēīōū" & vbCrLf & _
-               "Type the vowel then Ctrl =   ---»  ăĕĭŏŭ" & vbCrLf, 0)
+               "Type the vowel then Ctrl =   ---»  ăĕĭŏŭ" & vbCrLf, MsgBoxStyle.OkOnly)
     End Sub
 
 

@@ -126,17 +126,13 @@ Partial Public Class GetSpecialCharacters
     End Function
 
     Public Function addUpsideDownExclamationMark(ByVal selectedLetterBehindCursor As String) As String
-        Dim resultingStr As String = ""
         ' The mark is appended after the given text, not inserted before it: "a" gives "a¡". Any
         ' input is accepted without the help box, and Nothing concatenates as an empty string,
         ' giving "¡".
-        resultingStr = selectedLetterBehindCursor & "¡"
-        Return resultingStr
+        Return selectedLetterBehindCursor & "¡"
     End Function
     Public Function addUpsideDownQuestionMark(ByVal selectedLetterBehindCursor As String) As String
-        Dim resultingStr As String = ""
-        resultingStr = selectedLetterBehindCursor & "¿"
-        Return resultingStr
+        Return selectedLetterBehindCursor & "¿"
     End Function
 
 

@@ -8,11 +8,10 @@ Partial Public Class GetSpecialCharacters
        ''' </summary>
        Function changeSpanishVowelToUmlaut(ByVal selectedLetterBehindCursor As String) As String
            Dim vowel As String = selectedLetterBehindCursor
-           Dim currentLetterBehindCursor As String = selectedLetterBehindCursor
            ' Matching goes by Option Compare. Under Option Compare Text, "A" could match the
            ' lowercase case first and come back as "ä", so the case rules rely on Binary
            ' comparison.
-           Select Case currentLetterBehindCursor
+           Select Case selectedLetterBehindCursor
                Case Is = "a" : vowel = "ä"
                ' A vowel that already has a diaeresis maps to itself, so running the function
                ' twice changes nothing and does not open the help box.
