@@ -7,194 +7,193 @@ Partial Public Class GetSpecialCharacters
     ''' </summary>
     Public Function changeRussianVowelToGrave(selectedLetterBehindCursor As String) As String
         ' Starts as the input, so any letter no branch matches is handed back unchanged.
-        Dim letterToModifySmallCaseString = selectedLetterBehindCursor
+        Dim graveLetter = selectedLetterBehindCursor
         ' Nothing is case folded here, so upper and lower case each need their own branches. Under
         ' Option Compare Text, "=" would ignore case and the lowercase branches would also catch
         ' capitals.
-        Dim smallCaseString = selectedLetterBehindCursor
-        If smallCaseString = "a" Then
-            letterToModifySmallCaseString = "à"
-        ElseIf smallCaseString = "à" Then
+        If selectedLetterBehindCursor = "a" Then
+            graveLetter = "à"
+        ElseIf selectedLetterBehindCursor = "à" Then
             ' A letter that already has a grave maps to itself. Pressing the shortcut again leaves
             ' it as it is and does not open the help box.
-            letterToModifySmallCaseString = "à"
-        ElseIf smallCaseString = "а" Then
+            graveLetter = "à"
+        ElseIf selectedLetterBehindCursor = "а" Then
             ' Cyrillic input also comes back as the Latin grave letter. For example, Cyrillic "а"
             ' becomes Latin "à", not a Cyrillic letter with a combining accent.
-            letterToModifySmallCaseString = "à"
-        ElseIf smallCaseString = "ä" Then
-            letterToModifySmallCaseString = "à"
-        ElseIf smallCaseString = "ă" Then
-            letterToModifySmallCaseString = "à"
-        ElseIf smallCaseString = "á" Then
-            letterToModifySmallCaseString = "à"
-        ElseIf smallCaseString = "â" Then
-            letterToModifySmallCaseString = "à"
-        ElseIf smallCaseString = "ā" Then
-            letterToModifySmallCaseString = "à"
+            graveLetter = "à"
+        ElseIf selectedLetterBehindCursor = "ä" Then
+            graveLetter = "à"
+        ElseIf selectedLetterBehindCursor = "ă" Then
+            graveLetter = "à"
+        ElseIf selectedLetterBehindCursor = "á" Then
+            graveLetter = "à"
+        ElseIf selectedLetterBehindCursor = "â" Then
+            graveLetter = "à"
+        ElseIf selectedLetterBehindCursor = "ā" Then
+            graveLetter = "à"
 
-        ElseIf smallCaseString = "A" Then
+        ElseIf selectedLetterBehindCursor = "A" Then
             ' Capital forms give a capital grave so the user's case is kept.
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "À" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "А" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Ä" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Ă" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Á" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Â" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Ā" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Ä" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Ă" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Á" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Â" Then
-            letterToModifySmallCaseString = "À"
-        ElseIf smallCaseString = "Ā" Then
-            letterToModifySmallCaseString = "À"
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "À" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "А" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Ä" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Ă" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Á" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Â" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Ā" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Ä" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Ă" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Á" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Â" Then
+            graveLetter = "À"
+        ElseIf selectedLetterBehindCursor = "Ā" Then
+            graveLetter = "À"
 
-        ElseIf smallCaseString = "e" Then
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "è" Then
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "е" Then
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "ё" Then
+        ElseIf selectedLetterBehindCursor = "e" Then
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "è" Then
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "е" Then
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "ё" Then
             ' "ё" is treated as a form of "е" and also becomes "è".
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "ë" Then
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "ĕ" Then
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "é" Then
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "ê" Then
-            letterToModifySmallCaseString = "è"
-        ElseIf smallCaseString = "ē" Then
-            letterToModifySmallCaseString = "è"
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "ë" Then
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "ĕ" Then
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "é" Then
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "ê" Then
+            graveLetter = "è"
+        ElseIf selectedLetterBehindCursor = "ē" Then
+            graveLetter = "è"
 
-        ElseIf smallCaseString = "E" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "È" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "Е" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "Ё" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "Ë" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "Ĕ" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "É" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "Ê" Then
-            letterToModifySmallCaseString = "È"
-        ElseIf smallCaseString = "Ē" Then
-            letterToModifySmallCaseString = "È"
+        ElseIf selectedLetterBehindCursor = "E" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "È" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "Е" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "Ё" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "Ë" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "Ĕ" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "É" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "Ê" Then
+            graveLetter = "È"
+        ElseIf selectedLetterBehindCursor = "Ē" Then
+            graveLetter = "È"
 
-        ElseIf smallCaseString = "i" Then
-            letterToModifySmallCaseString = "ì"
-        ElseIf smallCaseString = "ì" Then
-            letterToModifySmallCaseString = "ì"
-        ElseIf smallCaseString = "ï" Then
-            letterToModifySmallCaseString = "ì"
-        ElseIf smallCaseString = "ĭ" Then
-            letterToModifySmallCaseString = "ì"
-        ElseIf smallCaseString = "í" Then
-            letterToModifySmallCaseString = "ì"
-        ElseIf smallCaseString = "î" Then
-            letterToModifySmallCaseString = "ì"
-        ElseIf smallCaseString = "ī" Then
-            letterToModifySmallCaseString = "ì"
+        ElseIf selectedLetterBehindCursor = "i" Then
+            graveLetter = "ì"
+        ElseIf selectedLetterBehindCursor = "ì" Then
+            graveLetter = "ì"
+        ElseIf selectedLetterBehindCursor = "ï" Then
+            graveLetter = "ì"
+        ElseIf selectedLetterBehindCursor = "ĭ" Then
+            graveLetter = "ì"
+        ElseIf selectedLetterBehindCursor = "í" Then
+            graveLetter = "ì"
+        ElseIf selectedLetterBehindCursor = "î" Then
+            graveLetter = "ì"
+        ElseIf selectedLetterBehindCursor = "ī" Then
+            graveLetter = "ì"
 
-        ElseIf smallCaseString = "I" Then
-            letterToModifySmallCaseString = "Ì"
-        ElseIf smallCaseString = "Ì" Then
-            letterToModifySmallCaseString = "Ì"
-        ElseIf smallCaseString = "Ï" Then
-            letterToModifySmallCaseString = "Ì"
-        ElseIf smallCaseString = "Ĭ" Then
-            letterToModifySmallCaseString = "Ì"
-        ElseIf smallCaseString = "Í" Then
-            letterToModifySmallCaseString = "Ì"
-        ElseIf smallCaseString = "Î" Then
-            letterToModifySmallCaseString = "Ì"
-        ElseIf smallCaseString = "Ī" Then
-            letterToModifySmallCaseString = "Ì"
-
-
-        ElseIf smallCaseString = "o" Then
-            letterToModifySmallCaseString = "ò"
-        ElseIf smallCaseString = "ò" Then
-            letterToModifySmallCaseString = "ò"
-        ElseIf smallCaseString = "о" Then
-            letterToModifySmallCaseString = "ò"
-        ElseIf smallCaseString = "ö" Then
-            letterToModifySmallCaseString = "ò"
-        ElseIf smallCaseString = "ŏ" Then
-            letterToModifySmallCaseString = "ò"
-        ElseIf smallCaseString = "ó" Then
-            letterToModifySmallCaseString = "ò"
-        ElseIf smallCaseString = "ô" Then
-            letterToModifySmallCaseString = "ò"
-        ElseIf smallCaseString = "ō" Then
-            letterToModifySmallCaseString = "ò"
-
-        ElseIf smallCaseString = "O" Then
-            letterToModifySmallCaseString = "Ò"
-        ElseIf smallCaseString = "Ò" Then
-            letterToModifySmallCaseString = "Ò"
-        ElseIf smallCaseString = "О" Then
-            letterToModifySmallCaseString = "Ò"
-        ElseIf smallCaseString = "Ö" Then
-            letterToModifySmallCaseString = "Ò"
-        ElseIf smallCaseString = "Ŏ" Then
-            letterToModifySmallCaseString = "Ò"
-        ElseIf smallCaseString = "Ó" Then
-            letterToModifySmallCaseString = "Ò"
-        ElseIf smallCaseString = "Ô" Then
-            letterToModifySmallCaseString = "Ò"
-        ElseIf smallCaseString = "Ō" Then
-            letterToModifySmallCaseString = "Ò"
+        ElseIf selectedLetterBehindCursor = "I" Then
+            graveLetter = "Ì"
+        ElseIf selectedLetterBehindCursor = "Ì" Then
+            graveLetter = "Ì"
+        ElseIf selectedLetterBehindCursor = "Ï" Then
+            graveLetter = "Ì"
+        ElseIf selectedLetterBehindCursor = "Ĭ" Then
+            graveLetter = "Ì"
+        ElseIf selectedLetterBehindCursor = "Í" Then
+            graveLetter = "Ì"
+        ElseIf selectedLetterBehindCursor = "Î" Then
+            graveLetter = "Ì"
+        ElseIf selectedLetterBehindCursor = "Ī" Then
+            graveLetter = "Ì"
 
 
-        ElseIf smallCaseString = "u" Then
-            letterToModifySmallCaseString = "ù"
-        ElseIf smallCaseString = "ù" Then
-            letterToModifySmallCaseString = "ù"
-        ElseIf smallCaseString = "ü" Then
-            letterToModifySmallCaseString = "ù"
-        ElseIf smallCaseString = "ŭ" Then
-            letterToModifySmallCaseString = "ù"
-        ElseIf smallCaseString = "ú" Then
-            letterToModifySmallCaseString = "ù"
-        ElseIf smallCaseString = "û" Then
-            letterToModifySmallCaseString = "ù"
-        ElseIf smallCaseString = "ū" Then
-            letterToModifySmallCaseString = "ù"
+        ElseIf selectedLetterBehindCursor = "o" Then
+            graveLetter = "ò"
+        ElseIf selectedLetterBehindCursor = "ò" Then
+            graveLetter = "ò"
+        ElseIf selectedLetterBehindCursor = "о" Then
+            graveLetter = "ò"
+        ElseIf selectedLetterBehindCursor = "ö" Then
+            graveLetter = "ò"
+        ElseIf selectedLetterBehindCursor = "ŏ" Then
+            graveLetter = "ò"
+        ElseIf selectedLetterBehindCursor = "ó" Then
+            graveLetter = "ò"
+        ElseIf selectedLetterBehindCursor = "ô" Then
+            graveLetter = "ò"
+        ElseIf selectedLetterBehindCursor = "ō" Then
+            graveLetter = "ò"
 
-        ElseIf smallCaseString = "U" Then
-            letterToModifySmallCaseString = "Ù"
-        ElseIf smallCaseString = "Ù" Then
-            letterToModifySmallCaseString = "Ù"
-        ElseIf smallCaseString = "Ü" Then
-            letterToModifySmallCaseString = "Ù"
-        ElseIf smallCaseString = "Ŭ" Then
-            letterToModifySmallCaseString = "Ù"
-        ElseIf smallCaseString = "Ú" Then
-            letterToModifySmallCaseString = "Ù"
-        ElseIf smallCaseString = "Û" Then
-            letterToModifySmallCaseString = "Ù"
-        ElseIf smallCaseString = "Ū" Then
-            letterToModifySmallCaseString = "Ù"
+        ElseIf selectedLetterBehindCursor = "O" Then
+            graveLetter = "Ò"
+        ElseIf selectedLetterBehindCursor = "Ò" Then
+            graveLetter = "Ò"
+        ElseIf selectedLetterBehindCursor = "О" Then
+            graveLetter = "Ò"
+        ElseIf selectedLetterBehindCursor = "Ö" Then
+            graveLetter = "Ò"
+        ElseIf selectedLetterBehindCursor = "Ŏ" Then
+            graveLetter = "Ò"
+        ElseIf selectedLetterBehindCursor = "Ó" Then
+            graveLetter = "Ò"
+        ElseIf selectedLetterBehindCursor = "Ô" Then
+            graveLetter = "Ò"
+        ElseIf selectedLetterBehindCursor = "Ō" Then
+            graveLetter = "Ò"
+
+
+        ElseIf selectedLetterBehindCursor = "u" Then
+            graveLetter = "ù"
+        ElseIf selectedLetterBehindCursor = "ù" Then
+            graveLetter = "ù"
+        ElseIf selectedLetterBehindCursor = "ü" Then
+            graveLetter = "ù"
+        ElseIf selectedLetterBehindCursor = "ŭ" Then
+            graveLetter = "ù"
+        ElseIf selectedLetterBehindCursor = "ú" Then
+            graveLetter = "ù"
+        ElseIf selectedLetterBehindCursor = "û" Then
+            graveLetter = "ù"
+        ElseIf selectedLetterBehindCursor = "ū" Then
+            graveLetter = "ù"
+
+        ElseIf selectedLetterBehindCursor = "U" Then
+            graveLetter = "Ù"
+        ElseIf selectedLetterBehindCursor = "Ù" Then
+            graveLetter = "Ù"
+        ElseIf selectedLetterBehindCursor = "Ü" Then
+            graveLetter = "Ù"
+        ElseIf selectedLetterBehindCursor = "Ŭ" Then
+            graveLetter = "Ù"
+        ElseIf selectedLetterBehindCursor = "Ú" Then
+            graveLetter = "Ù"
+        ElseIf selectedLetterBehindCursor = "Û" Then
+            graveLetter = "Ù"
+        ElseIf selectedLetterBehindCursor = "Ū" Then
+            graveLetter = "Ù"
         Else
             ' Only letters outside every vowel group reach this branch. The help box is a side
             ' effect; the function still returns the original letter, so the caller can put the
@@ -202,7 +201,7 @@ Partial Public Class GetSpecialCharacters
             showRussianSpecialCharactersShortcutsBox()
         End If
         ' The result is always one of the listed grave letters or the input itself.
-        Return letterToModifySmallCaseString
+        Return graveLetter
     End Function
 
 
