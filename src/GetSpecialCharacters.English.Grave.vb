@@ -11,7 +11,7 @@ Partial Public Class GetSpecialCharacters
         'and returns the value of the same "CHÀR" into an "À" including 
         'uppercase (if pressed SHIFT,then the correct unicode is selected)
 
-        'default r is the same r/esults
+        'r defaults to the input
         Dim r As String = selectedLetterBehindCursor
 
         ' The cases tell capitals from small letters only under Option Compare Binary. Under
@@ -20,7 +20,7 @@ Partial Public Class GetSpecialCharacters
         ' longer string, "" or Nothing all fall to Case Else.
         Select Case selectedLetterBehindCursor
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
+            'select all the lowercase vowels available and convert them into the correct pre-coded character
             '0
             Case "a"
                 r = "à"
@@ -39,7 +39,7 @@ Partial Public Class GetSpecialCharacters
             Case "ā"
                 r = "à"
 
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
+            'select all the capital vowels available and convert them into the correct pre-coded character
             '0
             Case "A"
                 r = "À"
@@ -56,7 +56,7 @@ Partial Public Class GetSpecialCharacters
             Case "Ā"
                 r = "À"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
+            'select all the lowercase vowels available and convert them into the correct pre-coded character
             '1
             Case "e"
                 r = "è"
@@ -73,7 +73,7 @@ Partial Public Class GetSpecialCharacters
             Case "ē"
                 r = "è"
 
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
+            'select all the capital vowels available and convert them into the correct pre-coded character
             '1
             Case "E"
                 r = "È"
@@ -90,7 +90,7 @@ Partial Public Class GetSpecialCharacters
             Case "Ē"
                 r = "È"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
+            'select all the lowercase vowels available and convert them into the correct pre-coded character
             '2
             Case "i"
                 r = "ì"
@@ -107,7 +107,7 @@ Partial Public Class GetSpecialCharacters
             Case "ī"
                 r = "ì"
 
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
+            'select all the capital vowels available and convert them into the correct pre-coded character
             '2
             Case "I"
                 r = "Ì"
@@ -124,7 +124,7 @@ Partial Public Class GetSpecialCharacters
             Case "Ī"
                 r = "Ì"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
+            'select all the lowercase vowels available and convert them into the correct pre-coded character
             '3
             Case "o"
                 r = "ò"
@@ -141,7 +141,7 @@ Partial Public Class GetSpecialCharacters
             Case "ō"
                 r = "ò"
 
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
+            'select all the capital vowels available and convert them into the correct pre-coded character
             '3
             Case "O"
                 r = "Ò"
@@ -158,7 +158,7 @@ Partial Public Class GetSpecialCharacters
             Case "Ō"
                 r = "Ò"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
+            'select all the lowercase vowels available and convert them into the correct pre-coded character
             '4
             Case "u"
                 r = "ù"
@@ -175,7 +175,7 @@ Partial Public Class GetSpecialCharacters
             Case "ū"
                 r = "ù"
 
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
+            'select all the capital vowels available and convert them into the correct pre-coded character
             '4
             Case "U"
                 r = "Ù"

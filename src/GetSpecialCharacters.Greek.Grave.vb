@@ -1,6 +1,6 @@
 Partial Public Class GetSpecialCharacters
 
-    'Greek Spcl Chars Sub 
+    'Greek special characters: grave accent
 
     Public Function changeGreekVowelToGrave(selectedLetterBehindCursor As String) As String
         ' The input is the default result, so a letter with no mapping comes back unchanged and
