@@ -1,206 +1,219 @@
-Partial Public Class GetSpecialCharacters
-
+Public Class GetSpecialCharacters
     ''' <summary>
-    ''' Maps a vowel in any of its seven listed forms (plain, grave, diaeresis, breve, acute,
-    ''' circumflex, macron) to the grave form of the same case. For example, "ä" gives "à" and "Ê"
-    ''' gives "È".
+    ''' Replaces a single vowel with its circumflex form and keeps its case, so "ä" becomes "â" and
+    ''' "Ō" becomes "Ô". Any other input, including Nothing or the empty string, comes back
+    ''' unchanged after the help box is shown.
     ''' </summary>
-    Public Function changeEnglishVowelToGrave(ByVal selectedLetterBehindCursor As String) As String
-
-        'this routine accepts a "CHÀR" (or any other supported character)
-        'and returns the value of the same "CHÀR" into an "À" including 
-        'uppercase (if pressed SHIFT,then the correct unicode is selected)
-
-        'default r is the same r/esults
-        Dim r As String = selectedLetterBehindCursor
-
-        ' The cases tell capitals from small letters only under Option Compare Binary. Under
-        ' Option Compare Text, "A" would match Case "a" first and come back as "à". Each case
-        ' matches one precomposed character exactly, so a base letter plus a combining mark, a
-        ' longer string, "" or Nothing all fall to Case Else.
+    Public Function changeLatinVowelToCircumflex(selectedLetterBehindCursor As String) As String
+        ' Starting from the input means the no-match path returns exactly what the caller passed
+        ' in.
+        Dim letter As String = selectedLetterBehindCursor
         Select Case selectedLetterBehindCursor
-
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
-            '0
+            ' Plain, macron, breve, grave, acute and diaeresis forms all give the same circumflex.
+            ' A vowel that already has a circumflex maps to itself, so calling this twice changes
+            ' nothing more.
             Case "a"
-                r = "à"
-            ' An already grave vowel maps to itself, so changing the same letter twice leaves it
-            ' as it is.
-            Case "à"
-                r = "à"
-            Case "ä"
-                r = "à"
-            Case "ă"
-                r = "à"
-            Case "á"
-                r = "à"
+                letter = "â"
             Case "â"
-                r = "à"
+                letter = "â"
+            Case "à"
+                letter = "â"
+            Case "ä"
+                letter = "â"
+            Case "ă"
+                letter = "â"
+            Case "á"
+                letter = "â"
+            Case "â"
+                letter = "â"
             Case "ā"
-                r = "à"
-
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
-            '0
+                letter = "â"
             Case "A"
-                r = "À"
-            Case "À"
-                r = "À"
-            Case "Ä"
-                r = "À"
-            Case "Ă"
-                r = "À"
-            Case "Á"
-                r = "À"
+                letter = "Â"
             Case "Â"
-                r = "À"
+                letter = "Â"
+            Case "À"
+                letter = "Â"
+            Case "Ä"
+                letter = "Â"
+            Case "Ă"
+                letter = "Â"
+            Case "Á"
+                letter = "Â"
+            Case "Â"
+                letter = "Â"
             Case "Ā"
-                r = "À"
+                letter = "Â"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
-            '1
             Case "e"
-                r = "è"
-            Case "è"
-                r = "è"
-            Case "ë"
-                r = "è"
-            Case "ĕ"
-                r = "è"
-            Case "é"
-                r = "è"
+                letter = "ê"
             Case "ê"
-                r = "è"
+                letter = "ê"
+            Case "è"
+                letter = "ê"
+            Case "ë"
+                letter = "ê"
+            Case "ĕ"
+                letter = "ê"
+            Case "é"
+                letter = "ê"
+            Case "ê"
+                letter = "ê"
             Case "ē"
-                r = "è"
-
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
-            '1
+                letter = "ê"
             Case "E"
-                r = "È"
-            Case "È"
-                r = "È"
-            Case "Ë"
-                r = "È"
-            Case "Ĕ"
-                r = "È"
-            Case "É"
-                r = "È"
+                letter = "Ê"
             Case "Ê"
-                r = "È"
+                letter = "Ê"
+            Case "È"
+                letter = "Ê"
+            Case "Ë"
+                letter = "Ê"
+            Case "Ĕ"
+                letter = "Ê"
+            Case "É"
+                letter = "Ê"
+            Case "Ê"
+                letter = "Ê"
             Case "Ē"
-                r = "È"
+                letter = "Ê"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
-            '2
             Case "i"
-                r = "ì"
-            Case "ì"
-                r = "ì"
-            Case "ï"
-                r = "ì"
-            Case "ĭ"
-                r = "ì"
-            Case "í"
-                r = "ì"
+                letter = "î"
             Case "î"
-                r = "ì"
+                letter = "î"
+            Case "ì"
+                letter = "î"
+            Case "ï"
+                letter = "î"
+            Case "ĭ"
+                letter = "î"
+            Case "í"
+                letter = "î"
+            Case "î"
+                letter = "î"
             Case "ī"
-                r = "ì"
-
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
-            '2
+                letter = "î"
             Case "I"
-                r = "Ì"
-            Case "Ì"
-                r = "Ì"
-            Case "Ï"
-                r = "Ì"
-            Case "Ĭ"
-                r = "Ì"
-            Case "Í"
-                r = "Ì"
+                letter = "Î"
             Case "Î"
-                r = "Ì"
+                letter = "Î"
+            Case "Ì"
+                letter = "Î"
+            Case "Ï"
+                letter = "Î"
+            Case "Ĭ"
+                letter = "Î"
+            Case "Í"
+                letter = "Î"
+            Case "Î"
+                letter = "Î"
             Case "Ī"
-                r = "Ì"
+                letter = "Î"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
-            '3
             Case "o"
-                r = "ò"
-            Case "ò"
-                r = "ò"
-            Case "ö"
-                r = "ò"
-            Case "ŏ"
-                r = "ò"
-            Case "ó"
-                r = "ò"
+                letter = "ô"
             Case "ô"
-                r = "ò"
+                letter = "ô"
+            Case "ò"
+                letter = "ô"
+            Case "ö"
+                letter = "ô"
+            Case "ŏ"
+                letter = "ô"
+            Case "ó"
+                letter = "ô"
+            Case "ô"
+                letter = "ô"
             Case "ō"
-                r = "ò"
-
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
-            '3
+                letter = "ô"
             Case "O"
-                r = "Ò"
-            Case "Ò"
-                r = "Ò"
-            Case "Ö"
-                r = "Ò"
-            Case "Ŏ"
-                r = "Ò"
-            Case "Ó"
-                r = "Ò"
+                letter = "Ô"
             Case "Ô"
-                r = "Ò"
+                letter = "Ô"
+            Case "Ò"
+                letter = "Ô"
+            Case "Ö"
+                letter = "Ô"
+            Case "Ŏ"
+                letter = "Ô"
+            Case "Ó"
+                letter = "Ô"
+            Case "Ô"
+                letter = "Ô"
             Case "Ō"
-                r = "Ò"
+                letter = "Ô"
 
-            'select all the lowercase v/owels available and convert them into the correct pre-coded character
-            '4
             Case "u"
-                r = "ù"
-            Case "ù"
-                r = "ù"
-            Case "ü"
-                r = "ù"
-            Case "ŭ"
-                r = "ù"
-            Case "ú"
-                r = "ù"
+                letter = "û"
             Case "û"
-                r = "ù"
+                letter = "û"
+            Case "ù"
+                letter = "û"
+            Case "ü"
+                letter = "û"
+            Case "ŭ"
+                letter = "û"
+            Case "ú"
+                letter = "û"
+            Case "û"
+                letter = "û"
             Case "ū"
-                r = "ù"
-
-            'select all the capital L/vowels available and convert them into the correct pre-coded character
-            '4
+                letter = "û"
             Case "U"
-                r = "Ù"
-            Case "Ù"
-                r = "Ù"
-            Case "Ü"
-                r = "Ù"
-            Case "Ŭ"
-                r = "Ù"
-            Case "Ú"
-                r = "Ù"
+                letter = "Û"
             Case "Û"
-                r = "Ù"
+                letter = "Û"
+            Case "Ù"
+                letter = "Û"
+            Case "Ü"
+                letter = "Û"
+            Case "Ŭ"
+                letter = "Û"
+            Case "Ú"
+                letter = "Û"
+            Case "Û"
+                letter = "Û"
             Case "Ū"
-                r = "Ù"
+                letter = "Û"
 
-            ' Anything not listed, including y, consonants and digits, shows the shortcuts box and
-            ' comes back unchanged, because r still holds the input.
+            ' MsgBox is modal, so the caller gets the unchanged letter only after the user closes
+            ' the box.
             Case Else
-                showEnglishSpecialCharactersShortcutsBox()
-
+                showLatinSpecialCharactersShortcutsBox()
         End Select
-
-        Return r
-
+        Return letter
     End Function
+    ''' <summary>
+    ''' Only c and C are handled. A vowel passed here falls to the help box and is
+    ''' returned as is.
+    ''' </summary>
+    Public Function changeLatinLetterToCedilla(selectedLetterBehindCursor As String) As String
+        ' A letter with no cedilla form is returned as passed.
+        Dim letter As String = selectedLetterBehindCursor
+        Select Case selectedLetterBehindCursor
+            Case "c"
+                letter = "ç"
+            Case "ç"
+                letter = "ç"
+            Case "C"
+                letter = "Ç"
+            Case "Ç"
+                letter = "Ç"
+
+            Case Else
+                showLatinSpecialCharactersShortcutsBox()
+        End Select
+        Return letter
+    End Function
+    ''' <summary>
+    ''' The lines list each Ctrl shortcut with the letters it produces, one accent per line. This
+    ''' sub only displays the text and changes no state.
+    ''' </summary>
+    Public Sub showLatinSpecialCharactersShortcutsBox()
+        MsgBox("Language must be set to Latin (Ancient) to make this change.  Place the cursor immediately after the vowel you want to change. If the vowel form does not exist in Latin, no change can be made." & vbNewLine & "Type the vowel then Ctrl -   ---»  ĀĒĪŌŪāēīōū" & vbNewLine &
+               "Type the vowel then Ctrl =   ---»  ĂĔĬŎŬăĕĭŏŭ" & vbNewLine & "Type the vowel then Ctrl \   ---»   ÀÈÌÒÙàèìòù" & vbNewLine & "Type the vowel then Ctrl /  ---»  ÁÉÍÓÚáéíóú" & vbNewLine &
+               "Type the vowel then Ctrl ;   ---»  ÄËÏÖÜäëïöü" & vbNewLine & "Type the vowel then Ctrl '   ---»  ÂÊÎÔÛâêîôû" & vbNewLine & "Ctrl + , then type C or c ---»  Çç" & vbNewLine)
+    End Sub
 
 End Class

@@ -1,5 +1,3 @@
-Imports System.Speech.Synthesis
-
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>
@@ -114,7 +112,7 @@ Partial Public Class GetSpecialCharacters
     ''' Only n and N are converted here, and ñ or Ñ stay as they are. Any vowel goes to the help box
     ''' and comes back unchanged.
     ''' </summary>
-    Public Function changeSpanishVowelToTrema(ByVal selectedLetterBehindCursor As String) As String
+    Public Function changeSpanishLetterToTilde(ByVal selectedLetterBehindCursor As String) As String
         Dim resultingStr As String = selectedLetterBehindCursor
         Select Case selectedLetterBehindCursor
             Case "n" : resultingStr = "ñ"
@@ -128,17 +126,13 @@ Partial Public Class GetSpecialCharacters
     End Function
 
     Public Function addUpsideDownExclamationMark(ByVal selectedLetterBehindCursor As String) As String
-        Dim resultingStr As String = ""
         ' The mark is appended after the given text, not inserted before it: "a" gives "a¡". Any
         ' input is accepted without the help box, and Nothing concatenates as an empty string,
         ' giving "¡".
-        resultingStr = selectedLetterBehindCursor & "¡"
-        Return resultingStr
+        Return selectedLetterBehindCursor & "¡"
     End Function
     Public Function addUpsideDownQuestionMark(ByVal selectedLetterBehindCursor As String) As String
-        Dim resultingStr As String = ""
-        resultingStr = selectedLetterBehindCursor & "¿"
-        Return resultingStr
+        Return selectedLetterBehindCursor & "¿"
     End Function
 
 

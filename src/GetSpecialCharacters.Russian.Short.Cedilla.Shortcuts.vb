@@ -1,5 +1,3 @@
-Option Strict Off
-Imports System.Media
 Partial Public Class GetSpecialCharacters
 
     ''' <summary>
@@ -219,7 +217,7 @@ Partial Public Class GetSpecialCharacters
     ''' Only c and C have a cedilla form here. Every vowel goes to Case Else and shows the shortcut
     ''' message.
     ''' </summary>
-    Function changeRussianVowelToCedilla(selectedLetterBehindCursor As String) As String
+    Function changeRussianLetterToCedilla(selectedLetterBehindCursor As String) As String
         Dim tempString As String = selectedLetterBehindCursor
         Select Case selectedLetterBehindCursor
             Case "c"
@@ -249,7 +247,7 @@ Partial Public Class GetSpecialCharacters
                "Type the vowel then Ctrl ; ---»  äëïöü" & vbCrLf & _
                "Type the vowel then Ctrl '  ---»  âêîôû" & vbCrLf & _
                "Type the vowel then Ctrl -   ---»  āēīōū" & vbCrLf & _
-               "Type the vowel then Ctrl =   ---»  ăĕĭŏŭ" & vbCrLf, 0)
+               "Type the vowel then Ctrl =   ---»  ăĕĭŏŭ" & vbCrLf, MsgBoxStyle.OkOnly)
     End Sub
 
 
