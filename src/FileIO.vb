@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Text
-
 ''' <summary>
 ''' File reading and writing, and the Searches.dat layout: itemTitleN=title lines, a "Eº§" line,
 ''' then per entry an itemN=title line, its key=value lines and a "Eº§" line.

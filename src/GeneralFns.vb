@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Small helpers shared by the forms.
 ''' </summary>

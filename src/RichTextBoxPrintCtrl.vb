@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 ''' <summary>
 ''' A RichTextBox that prints a range of its text on a page. It draws with managed GDI+ rather than
 ''' EM_FORMATRANGE, so it prints wherever Windows Forms runs.

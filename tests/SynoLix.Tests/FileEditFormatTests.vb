@@ -1,5 +1,3 @@
-Imports SynoLix.My
-
 ''' <summary>
 ''' The main window's File, Edit, Format and dialog commands, pressed as the user presses them.
 ''' Saves go to a file already open, and the text is left unmodified before New and Exit, but

@@ -1,6 +1,3 @@
-Imports System.Drawing.Printing
-Imports SynoLix.My
-
 ''' <summary>
 ''' Printing as Print Preview runs it: the main window's PrintDocument1 and its PrintPage handler,
 ''' drawn on bitmap pages so that no printer is needed.

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports SynoLix.My
-
 ''' <summary>
 ''' Focus, caret and mouse events of the main window, raised the way Windows Forms raises them.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports SynoLix.My
-
 ''' <summary>
 ''' Quick search, the colour search window, saved searches, language markers and sections, through
 ''' the default form instances as the program joins them.

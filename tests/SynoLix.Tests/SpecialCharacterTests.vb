@@ -1,5 +1,3 @@
-Imports SynoLix.My
-
 ''' <summary>
 ''' The special-character buttons btnSpChar0-9 of the main window, pressed as the program presses
 ''' them, in the current language's order. No test takes a path that opens a shortcuts box.

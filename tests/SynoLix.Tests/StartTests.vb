@@ -1,5 +1,3 @@
-Imports SynoLix.My
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
